@@ -1,7 +1,7 @@
 Imports System
 Imports System.Data.OleDb
 Imports System.IO
-Imports Intact
+Imports IntactTools.IntactTools
 Public Class MDIParent1
     Dim Trans_LT_Year As Integer
     Dim CrDate As Date

@@ -13,6 +13,52 @@ Module ModuleLinkLibrary
     Public G__OPERATION As Byte
     Public G_LASTREGNO As String
 
+    ' Environment values read at start from P_EnvironmentSetup.
+    Public G__CUR_DATE As Date
+    Public G__ADMIN_LOCK_DATE As Date
+    ' Licence details, filled by SetLicenseEnv.
+    Public G__CREATEDATE As Date
+    Public G__COMPANYNAME As String
+    Public G__COMPANYADDRESSLINE1 As String
+    Public G__COMPANYADDRESSLINE2 As String
+    Public G__ISDEMOSTR As String
+    Public G__PRODUCTCODE As String
+    ' The logged-in user, set by frmLogin. User type "A" is an administrator.
+    Public G__CURRENT_UID As String = ""
+    Public G__CURRENT_UNAME As String
+    Public G__CURRENT_UTYPE As String
+    ''' <summary>
+    ''' frmLogin sets it to "Cancel" when the login is cancelled.
+    ''' </summary>
+    Public USEANDTHROW As String
+
+    ''' <summary>
+    ''' Fills the licence details from License.int in the program folder, whose lines are
+    ''' "Key:Value" with the value in Encrypt_v1's encoding. Without the file they stay empty.
+    ''' </summary>
+    Public Sub SetLicenseEnv()
+        Dim strLine As String
+        Dim strValue As String
+        Dim intColon As Integer
+        Try
+            For Each strLine In IO.File.ReadAllLines(My.Application.Info.DirectoryPath & "\" & "License.int")
+                intColon = strLine.IndexOf(":")
+                If intColon > 0 Then
+                    strValue = IntactTools.IntactTools.Decrypt_v1(strLine.Substring(intColon + 1))
+                    Select Case Trim(strLine.Substring(0, intColon))
+                        Case "CreateDate" : G__CREATEDATE = Date.Parse(strValue)
+                        Case "CompanyName" : G__COMPANYNAME = strValue
+                        Case "AddressLine1" : G__COMPANYADDRESSLINE1 = strValue
+                        Case "AddressLine2" : G__COMPANYADDRESSLINE2 = strValue
+                        Case "IsDemo" : G__ISDEMOSTR = strValue
+                        Case "ProductCode" : G__PRODUCTCODE = strValue
+                    End Select
+                End If
+            Next
+        Catch ex As Exception
+        End Try
+    End Sub
+
     ''' <summary>
     ''' The form is held as Object, so byteOperation is bound at run time; renaming that property on
     ''' a form fails only when this form is opened.

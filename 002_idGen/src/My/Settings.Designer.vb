@@ -43,6 +43,14 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=|DataDirectory|idGen.db;FailIfMissing=True")>  _
+        Public ReadOnly Property ConString() As String
+            Get
+                Return CType(Me("ConString"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
