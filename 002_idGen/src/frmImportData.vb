@@ -71,12 +71,12 @@ Public Class frmImportData
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         FolderBrowserDialog1.ShowDialog()
-        ' A drive root such as "C:\" is three characters and already ends in a backslash. Any
-        ' other folder gets one appended, so the file name can be joined directly.
+        ' A drive root such as "C:\" is three characters and already ends in a separator. Any
+        ' other folder gets the path separator appended, so the file name can be joined directly.
         If Len(Trim(FolderBrowserDialog1.SelectedPath)) = 3 Then
             lblBackupFolder.Text = FolderBrowserDialog1.SelectedPath
         Else
-            lblBackupFolder.Text = Trim(FolderBrowserDialog1.SelectedPath) & "\"
+            lblBackupFolder.Text = Trim(FolderBrowserDialog1.SelectedPath) & IO.Path.DirectorySeparatorChar
         End If
     End Sub
 

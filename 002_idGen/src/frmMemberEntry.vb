@@ -190,13 +190,6 @@ Public Class frmMemberEntry
             Exit Sub
         End If
 
-        If ByteOperation = 3 Then
-            If IsAnyRecord("tblMembers", "MemberType='" + Replace(Trim(cmbMemberType.Text), "'", "''") + "'") = True Then
-                MsgBox("Deletion Ristricted...! There are some entry of this Member Type is exists in Member Entry.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
-                Con.Close()
-                Exit Sub
-            End If
-        End If
         ' ShowQuit asks for confirmation and reports the answer in MYQUIT, where 1 means go ahead.
         ShowQuit(ByteOperation)
         If MYQUIT = 1 Then

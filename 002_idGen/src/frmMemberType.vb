@@ -190,6 +190,14 @@ Public Class frmMemberType
             Exit Sub
         End If
         objCmdMemberType = Nothing
+        ' A member type that members still use cannot be deleted.
+        If ByteOperation = 3 Then
+            If IsAnyRecord("tblMembers", "MemberType='" + Replace(Trim(txtMemberType.Text), "'", "''") + "'") = True Then
+                MsgBox("Deletion Ristricted...! There are some entry of this Member Type is exists in Member Entry.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+                objConMemberType.Close()
+                Exit Sub
+            End If
+        End If
 
         ' The save only runs when ShowQuit leaves MYQUIT at 1.
         ShowQuit(ByteOperation)

@@ -1,0 +1,117 @@
+Imports Mono.Data.Sqlite
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' What the tests share: a fresh database made from idGen.sql, the main window opened behind the
+''' licence check, a logged-in user, and answers to the message boxes that a job shows.
+''' </summary>
+Module TestHelpers
+    ''' <summary>
+    ''' Texts of the message boxes answered by Answer, in the order they were shown.
+    ''' </summary>
+    Public Shown As New List(Of String)
+
+    ''' <summary>
+    ''' Points idGen at a new database made from its schema and logs in as the user, ADMIN by
+    ''' default.
+    ''' </summary>
+    Public Sub NewDatabase(Optional ByVal UserID As String = "ADMIN")
+        Dim strFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "idGenTest_" & Guid.NewGuid().ToString("N") & ".db")
+        idGen.DatabaseLibrary.ConString = "Data Source=" & strFile
+        Execute(IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "idGen.sql")))
+        idGen.ModuleLinkLibrary.G__CURRENT_UID = UserID
+        Shown.Clear()
+    End Sub
+
+    Public Sub Execute(ByVal strSQL As String, ByVal ParamArray Values() As Object)
+        Dim con As New SqliteConnection(idGen.DatabaseLibrary.ConString)
+        con.Open()
+        Dim cmd As New SqliteCommand(strSQL, con)
+        For Each v In Values
+            cmd.Parameters.Add(New SqliteParameter With {.Value = v})
+        Next
+        cmd.ExecuteNonQuery()
+        con.Close()
+    End Sub
+
+    Public Function Scalar(ByVal strSQL As String, ByVal ParamArray Values() As Object) As Object
+        Dim con As New SqliteConnection(idGen.DatabaseLibrary.ConString)
+        con.Open()
+        Dim cmd As New SqliteCommand(strSQL, con)
+        For Each v In Values
+            cmd.Parameters.Add(New SqliteParameter With {.Value = v})
+        Next
+        Scalar = cmd.ExecuteScalar()
+        con.Close()
+    End Function
+
+    ''' <summary>
+    ''' Shows the main window with its Load handler, the start and its licence check, taken off.
+    ''' The MDI children load only once it is shown.
+    ''' </summary>
+    Public Function MainWindow() As idGen.MDIParent1
+        Dim main As idGen.MDIParent1 = idGen.My.MyProject.Forms.MDIParent1
+        If Not main.Visible Then
+            GetType(Form).GetEvent("Load").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, "MDIParent1_Load"))
+            main.Show()
+        End If
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' Runs the action while answering each message box shown with the given results in turn
+    ''' (Yes for a confirmation, OK for a message once the list runs out).
+    ''' </summary>
+    Public Sub Answer(ByVal action As Action, ByVal ParamArray Results() As DialogResult)
+        Dim queue As New Queue(Of DialogResult)(Results)
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+                                     If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                         Shown.Add(MessageText(f))
+                                         f.DialogResult = If(queue.Count > 0, queue.Dequeue(), DialogResult.OK)
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+        Try
+            action()
+        Finally
+            tmr.Stop()
+            tmr.Dispose()
+        End Try
+    End Sub
+
+    Private Function MessageText(ByVal f As Form) As String
+        Dim fld = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return If(fld Is Nothing, f.Text, CStr(fld.GetValue(f)))
+    End Function
+
+    ''' <summary>
+    ''' Lets the form's pending events run.
+    ''' </summary>
+    Public Sub Pump()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>
+    ''' Calls a form's private method, as the control that the user works would.
+    ''' </summary>
+    Public Function CallPrivate(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    ''' <summary>
+    ''' A small PNG of one colour.
+    ''' </summary>
+    Public Function MakeImage(ByVal strFile As String, ByVal colour As Color) As String
+        Using bmp As New Bitmap(40, 50)
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(colour)
+            End Using
+            bmp.Save(strFile, Imaging.ImageFormat.Png)
+        End Using
+        Return strFile
+    End Function
+End Module
