@@ -340,10 +340,10 @@ Module IntactToolsModule
             End If
          End If
       Loop
-      _NumWordInt = wholeStr
+      _NumWordInt = Trim(wholeStr)
       Exit Function
 myerror:
-      _NumWordInt = wholeStr
+      _NumWordInt = Trim(wholeStr)
    End Function
 
 End Module
