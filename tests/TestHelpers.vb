@@ -50,6 +50,8 @@ Module TestHelpers
     ''' The MDI children load only once it is shown.
     ''' </summary>
     Public Function MainWindow() As idGen.MDIParent1
+        ' Events left by the forms of an earlier test run first, so that they answer no message box here.
+        For k = 1 To 20 : Application.DoEvents() : Threading.Thread.Sleep(10) : Next
         Dim main As idGen.MDIParent1 = idGen.My.MyProject.Forms.MDIParent1
         If Not main.Visible Then
             GetType(Form).GetEvent("Load").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, "MDIParent1_Load"))
