@@ -98,6 +98,7 @@ Public Class MDIParent1
         End If
     End Sub
 
+    ' Each child gets its MDI parent before Show (see ShowUserCreationForm).
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
         ExitPointFromSoftware()
     End Sub
@@ -108,30 +109,37 @@ Public Class MDIParent1
         ShowCardSettingForm(1)
     End Sub
     Private Sub cmdLayoutSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLayoutSetting.Click
+        frmViewLayoutSetting.MdiParent = Me
         frmViewLayoutSetting.Show()
     End Sub
     Private Sub cmdMemberEntry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMemberEntry.Click
         ShowMemberEntryForm(1)
     End Sub
     Private Sub cmdPrintCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintCard.Click
+        frmPrintCard.MdiParent = Me
         frmPrintCard.Show()
     End Sub
     Private Sub cmdBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdBack.Click
+        frmBackupSQLServer.MdiParent = Me
         frmBackupSQLServer.Show()
     End Sub
     Private Sub cmdMemberType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMemberType.Click
         ShowMemberTypeForm(1)
     End Sub
     Private Sub cmdImpData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImpData.Click
+        frmImportData.MdiParent = Me
         frmImportData.Show()
     End Sub
     Private Sub cmdClearData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClearData.Click
+        frmClearDatabasePanel.MdiParent = Me
         frmClearDatabasePanel.Show()
     End Sub
     Private Sub cmdAuthentication_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAuthentication.Click
+        frmServiceAuthentication.MdiParent = Me
         frmServiceAuthentication.Show()
     End Sub
     Private Sub cmdAbtProduct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAbtProduct.Click
+        frmAboutProduct.MdiParent = Me
         frmAboutProduct.Show()
     End Sub
 End Class

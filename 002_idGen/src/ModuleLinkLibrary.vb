@@ -61,23 +61,27 @@ Module ModuleLinkLibrary
 
     ''' <summary>
     ''' The form is held as Object, so byteOperation is bound at run time; renaming that property on
-    ''' a form fails only when this form is opened.
+    ''' a form fails only when this form is opened. The MDI parent is set before Show: under Mono a
+    ''' form that gets it only in its Load loads twice and leaves a window that fails once it closes.
     ''' </summary>
     Public Sub ShowUserCreationForm(ByVal Operation As Byte)
         Dim frmUserCreateionObject As Object = New frmUserCreation()
         frmUserCreateionObject.byteOperation = Operation
+        frmUserCreateionObject.MdiParent = MDIParent1
         frmUserCreateionObject.Show()
 
     End Sub
     Public Sub ShowCardSettingForm(ByVal Operation As Byte)
         Dim frmCardSettingObject As Object = New frmCardSetting()
         frmCardSettingObject.byteOperation = Operation
+        frmCardSettingObject.MdiParent = MDIParent1
         frmCardSettingObject.Show()
 
     End Sub
     Public Sub ShowMemberEntryForm(ByVal Operation As Byte)
         Dim frmMemberEntryObject As Object = New frmMemberEntry()
         frmMemberEntryObject.byteOperation = Operation
+        frmMemberEntryObject.MdiParent = MDIParent1
         frmMemberEntryObject.Show()
 
     End Sub
@@ -85,6 +89,7 @@ Module ModuleLinkLibrary
     Public Sub ShowMemberTypeForm(ByVal Operation As Byte)
         Dim frmMemberTypeObject As Object = New frmMemberType()
         frmMemberTypeObject.byteOperation = Operation
+        frmMemberTypeObject.MdiParent = MDIParent1
         frmMemberTypeObject.Show()
     End Sub
 End Module
