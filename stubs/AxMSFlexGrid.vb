@@ -28,7 +28,7 @@ Namespace AxMSFlexGridLib
         Public Sub New()
             Controls.Add(View)
             AddHandler View.KeyPress, Sub(sender, e) RaiseEvent KeyPressEvent(Me, New DMSFlexGridEvents_KeyPressEvent(AscW(e.KeyChar)))
-            AddHandler View.CellClick, Sub(sender, e) If e.RowIndex >= 0 Then intRow = e.RowIndex + 1
+            AddHandler View.CurrentCellChanged, Sub(sender, e) If View.CurrentCell IsNot Nothing Then intRow = View.CurrentCell.RowIndex + 1
         End Sub
 
         Public Sub BeginInit() Implements ComponentModel.ISupportInitialize.BeginInit
@@ -62,7 +62,11 @@ Namespace AxMSFlexGridLib
             Set(ByVal value As Integer)
                 intRow = value
                 View.ClearSelection()
-                If value > 0 Then View.Rows(value - 1).Selected = True
+                If value > 0 Then
+                    ' The keys and clicks in the grid move on from the current row, as in the FlexGrid.
+                    View.CurrentCell = View.Rows(value - 1).Cells(View.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index)
+                    View.Rows(value - 1).Selected = True
+                End If
             End Set
         End Property
 
@@ -88,7 +92,7 @@ Namespace AxMSFlexGridLib
         Public Property TextMatrix(ByVal rowIndex As Integer, ByVal colIndex As Integer) As String
             Get
                 If rowIndex = 0 Then Return View.Columns(colIndex).HeaderText
-                Return CStr(View.Rows(rowIndex - 1).Cells(colIndex).Value)
+                Return If(CStr(View.Rows(rowIndex - 1).Cells(colIndex).Value), "")
             End Get
             Set(ByVal value As String)
                 If rowIndex = 0 Then

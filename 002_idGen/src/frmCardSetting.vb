@@ -7,6 +7,12 @@ Public Class frmCardSetting
     Public ByteOperation As Byte
     Private Perm As New PermissionOnCCC(101)
 
+    Public Sub New()
+        InitializeComponent()
+        ' Under Mono a form made an MDI child in Load, once its window exists, fails as it closes.
+        MdiParent = MDIParent1
+    End Sub
+
     ''' <summary>
     ''' Fills the card ID list from every row of tblCardSetting. A code typed that is not in the
     ''' list is treated as a new card by PrintData.
@@ -68,10 +74,11 @@ Public Class frmCardSetting
 
     ''' <summary>
     ''' Leaving the box and picking an item both reload the fields. An unknown code clears anything
-    ''' already typed and switches to New.
+    ''' already typed and switches to New. The box also loses the focus to the delete's confirmation,
+    ''' where a reload would turn the delete back into Modify.
     ''' </summary>
     Private Sub cmbCardID_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCardID.LostFocus
-        Call PrintData(cmbCardID.Text)
+        If Me.ByteOperation <> 3 Then Call PrintData(cmbCardID.Text)
     End Sub
 
     Private Sub cmbCardID_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCardID.SelectedValueChanged
@@ -166,6 +173,7 @@ Public Class frmCardSetting
             ' layout settings cannot be deleted.
             If IsAnyRecord("P_VeiwLayoutSetting", "CardID='" & Replace(Trim(Me.cmbCardID.Text), "'", "''") & "'") = True Then
                 MsgBox("Deletion Ristricted...! There are some entry of this Card ID is available in Layout Setting.", MsgBoxStyle.Critical)
+                Me.ByteOperation = 2
                 objConn.Close()
                 Exit Sub
             End If

@@ -6,6 +6,12 @@ Public Class frmMemberEntry
     Public ByteOperation As Byte
     Private Perm As New DatabaseLibrary.PermissionOnCCC(104)
 
+    Public Sub New()
+        InitializeComponent()
+        ' Under Mono a form made an MDI child in Load, once its window exists, fails as it closes.
+        MdiParent = MDIParent1
+    End Sub
+
     ' '''''''''''''''''''' Adding Controll Dynamically
 
     Private txtBox(20) As TextBox

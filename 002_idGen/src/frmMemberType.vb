@@ -2,6 +2,12 @@ Public Class frmMemberType
     Public ByteOperation As Byte
     Private Perm As New DatabaseLibrary.PermissionOnCCC(103)
 
+    Public Sub New()
+        InitializeComponent()
+        ' Under Mono a form made an MDI child in Load, once its window exists, fails as it closes.
+        MdiParent = MDIParent1
+    End Sub
+
     Private Sub frmMemberType_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.MdiParent = MDIParent1
         'Router Operation according to Operation variable
@@ -194,6 +200,7 @@ Public Class frmMemberType
         If ByteOperation = 3 Then
             If IsAnyRecord("tblMembers", "MemberType='" + Replace(Trim(txtMemberType.Text), "'", "''") + "'") = True Then
                 MsgBox("Deletion Ristricted...! There are some entry of this Member Type is exists in Member Entry.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+                ByteOperation = 2
                 objConMemberType.Close()
                 Exit Sub
             End If

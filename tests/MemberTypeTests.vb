@@ -1,0 +1,67 @@
+Public Class MemberTypeTests
+    Private Function Opened() As idGen.frmMemberType
+        Return Application.OpenForms.OfType(Of idGen.frmMemberType)().Last()
+    End Function
+
+    Private Sub Press(ByVal frm As idGen.frmMemberType, ByVal keyData As Keys)
+        Answer(Sub() CallPrivate(frm, "frmMemberType_KeyDown", frm, New KeyEventArgs(keyData)), DialogResult.Yes)
+    End Sub
+
+    <Fact>
+    Public Sub TypeIsSavedListedFoundPickedAndModified()
+        NewDatabase()
+        MainWindow()
+        idGen.ShowMemberTypeForm(1)
+        Dim frm = Opened()
+        frm.txtMemberType.Focus()
+        frm.txtMemberType.Text = "STAFF"
+        frm.txtIDPrefix.Focus()
+        frm.txtIDPrefix.Text = "S"
+        Execute("Insert Into tblMemberType Values ('STUDENT','T'),('GUEST','G')")
+        Press(frm, Keys.Control Or Keys.S)
+        frm = Opened()
+        Assert.Equal("GUEST G STAFF S STUDENT T", String.Join(" ", From r In {1, 2, 3} From c In {5, 6} Select frm.Grid.TextMatrix(r, c)))
+        Assert.Equal(4, frm.Grid.Rows)
+
+        frm.txtMemberType.Focus()
+        frm.txtMemberType.Text = "st"
+        Assert.Equal(2, frm.Grid.Row)
+        ' Down reaches the form first (KeyPreview), which moves the focus to the grid.
+        CallPrivate(frm, "frmMemberType_KeyDown", frm, New KeyEventArgs(Keys.Down))
+        CallPrivate(frm, "txtDesignation_KeyDown", frm.txtMemberType, New KeyEventArgs(Keys.Down))
+        Assert.Equal(3, frm.Grid.Row)
+        CallPrivate(frm, "Grid_KeyPressEvent", frm.Grid, New AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent(13))
+        Assert.Equal({"STUDENT", "T", "Modify"}, {frm.txtMemberType.Text, frm.txtIDPrefix.Text, frm.lblOperation.Text})
+        frm.txtIDPrefix.Focus()
+        frm.txtIDPrefix.Text = "ST"
+        Press(frm, Keys.Control Or Keys.S)
+        Assert.Equal("ST", Scalar("Select IDPrefix From tblMemberType Where MemberType='STUDENT'"))
+        Assert.Equal(3, CInt(Scalar("Select Count(*) From tblMemberType")))
+    End Sub
+
+    <Fact>
+    Public Sub TypeInUseIsKeptUnusedIsDeletedAndDuplicateRefused()
+        NewDatabase()
+        Execute("Insert Into tblMemberType Values ('STAFF','S'),('GUEST','G')")
+        Execute("Insert Into tblMembers (MemberType,MemberID) Values ('STAFF',1)")
+        MainWindow()
+        idGen.ShowMemberTypeForm(1)
+        Dim frm = Opened()
+        frm.txtMemberType.Focus()
+        frm.txtMemberType.Text = "STAFF"
+        Press(frm, Keys.Control Or Keys.S)
+        Assert.Equal("Member Type Already Exists.", Shown.Last())
+        frm.txtIDPrefix.Focus()
+        Press(frm, Keys.Control Or Keys.D)
+        Assert.Equal("Deletion Ristricted...! There are some entry of this Member Type is exists in Member Entry.", Shown.Last())
+        frm.txtIDPrefix.Text = "SF"
+        Press(frm, Keys.Control Or Keys.S)
+        frm = Opened()
+        frm.Grid.Focus()
+        frm.Grid.Row = 1
+        CallPrivate(frm, "Grid_KeyPressEvent", frm.Grid, New AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent(13))
+        Press(frm, Keys.Control Or Keys.D)
+        Assert.Equal("STAFF SF", Scalar("Select Group_Concat(MemberType || ' ' || IDPrefix) From tblMemberType"))
+        Assert.Equal(2, Opened().Grid.Rows)
+    End Sub
+End Class
