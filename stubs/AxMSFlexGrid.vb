@@ -11,11 +11,22 @@ Namespace AxMSFlexGridLib
         End Sub
     End Class
 
+    ''' <summary>
+    ''' A DataGridView that, as the FlexGrid, stays on its row at Enter and only passes the key on.
+    ''' </summary>
+    Friend Class GridView
+        Inherits DataGridView
+
+        Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+            Return e.KeyCode <> Keys.Enter AndAlso MyBase.ProcessDataGridViewKey(e)
+        End Function
+    End Class
+
     Public Class AxMSFlexGrid
         Inherits UserControl
         Implements ComponentModel.ISupportInitialize
 
-        Private ReadOnly View As New DataGridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .ReadOnly = True,
+        Private ReadOnly View As New GridView With {.Dock = DockStyle.Fill, .AllowUserToAddRows = False, .ReadOnly = True,
             .RowHeadersVisible = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .ColumnCount = 2, .RowCount = 1}
         Private intRow As Integer = 1
         Private intCol As Integer

@@ -366,6 +366,11 @@ Public Class frmMemberEntry
         Reader = Comm.ExecuteReader
         Dim monTempFont As ViewLayoutSetting.ViewLayout
 
+        ' The fields of the card chosen before go.
+        For i = 0 To TotTxtBox - 1
+            GroupBox1.Controls.Remove(lbl(i))
+            GroupBox1.Controls.Remove(txtBox(i))
+        Next
         i = 0
         ' Labels start at x 10 and text boxes at x 200, with rows 25 apart. The third field sits
         ' at y 140 (90 + 2 * 25).
@@ -488,6 +493,8 @@ Public Class frmMemberEntry
     End Sub
 
     Public Sub setImageInBox()
+        ' A photo file chosen for the member shown before is not saved again for this one.
+        picImage.ImageLocation = Nothing
 		Dim Con As Object = New OleDb.OleDbConnection
 		Con.ConnectionString = DatabaseLibrary.ConString
 		Con.Open()
