@@ -68,10 +68,11 @@ Public Class frmCardSetting
 
     ''' <summary>
     ''' Leaving the box and picking an item both reload the fields. An unknown code clears anything
-    ''' already typed and switches to New.
+    ''' already typed and switches to New. The box also loses the focus to the delete's confirmation,
+    ''' where a reload would turn the delete back into Modify.
     ''' </summary>
     Private Sub cmbCardID_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCardID.LostFocus
-        Call PrintData(cmbCardID.Text)
+        If Me.ByteOperation <> 3 Then Call PrintData(cmbCardID.Text)
     End Sub
 
     Private Sub cmbCardID_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCardID.SelectedValueChanged
@@ -166,6 +167,7 @@ Public Class frmCardSetting
             ' layout settings cannot be deleted.
             If IsAnyRecord("P_VeiwLayoutSetting", "CardID='" & Replace(Trim(Me.cmbCardID.Text), "'", "''") & "'") = True Then
                 MsgBox("Deletion Ristricted...! There are some entry of this Card ID is available in Layout Setting.", MsgBoxStyle.Critical)
+                Me.ByteOperation = 2
                 objConn.Close()
                 Exit Sub
             End If

@@ -194,6 +194,7 @@ Public Class frmMemberType
         If ByteOperation = 3 Then
             If IsAnyRecord("tblMembers", "MemberType='" + Replace(Trim(txtMemberType.Text), "'", "''") + "'") = True Then
                 MsgBox("Deletion Ristricted...! There are some entry of this Member Type is exists in Member Entry.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+                ByteOperation = 2
                 objConMemberType.Close()
                 Exit Sub
             End If
