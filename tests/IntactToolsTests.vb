@@ -1,6 +1,3 @@
-Imports Microsoft.VisualBasic.ApplicationServices
-Imports IT = IntactTools.IntactTools
-
 Public Class IntactToolsTests
     <Fact>
     Public Sub TextEncodedDecodesBack()
