@@ -1,0 +1,92 @@
+''' <summary>
+''' Pixel counts for the tests that look at what was drawn, and a main window to start from.
+''' </summary>
+Friend Module Ink
+    ''' <summary>
+    ''' The main window, once what earlier tests left has run out (see Closing).
+    ''' </summary>
+    Function FreshMainWindow() As idGen.MDIParent1
+        For k = 1 To 5
+            Threading.Thread.Sleep(50)
+            Pump()
+        Next
+        Return MainWindow()
+    End Function
+
+    ''' <summary>
+    ''' Runs an action that closes the MDI child. Under Mono a child closed outside a message loop is
+    ''' still sent messages that throw ObjectDisposedException, and with no ThreadException handler the
+    ''' test host then closes the main window, under the next test. So the child is hidden first,
+    ''' and those messages run out here with that exception ignored.
+    ''' </summary>
+    Sub Closing(ByVal frm As Form, ByVal action As Action)
+        Dim ignore As Threading.ThreadExceptionEventHandler = Sub(s, e)
+                                                                  If Not TypeOf e.Exception Is ObjectDisposedException Then Throw e.Exception
+                                                              End Sub
+        AddHandler Application.ThreadException, ignore
+        Try
+            frm.Hide()
+            action()
+            FreshMainWindow()
+        Finally
+            RemoveHandler Application.ThreadException, ignore
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' How many pixels of the area are red (R over 150, G and B under 100), or black when red is
+    ''' False (R, G and B under 90).
+    ''' </summary>
+    Function Count(ByVal bmp As Bitmap, ByVal r As Rectangle, Optional ByVal red As Boolean = False) As Integer
+        For x = r.Left To r.Right - 1
+            For y = r.Top To r.Bottom - 1
+                Dim c = bmp.GetPixel(x, y)
+                If If(red, c.R > 150 And c.G < 100 And c.B < 100, c.R < 90 And c.G < 90 And c.B < 90) Then Count += 1
+            Next
+        Next
+        Return Count
+    End Function
+End Module
+
+Public Class CommonLibraryTests
+    <Fact>
+    Public Sub RotatedDrawingLandsOnTheGivenCornerAndNumbersAreRead()
+        ' After RotateTransform(90), a 30 x 10 box drawn at (getX, getY) has its corner at (60, 20)
+        ' and runs down from it, to the left of x = 60.
+        Using bmp As New Bitmap(100, 100), g = Graphics.FromImage(bmp)
+            g.Clear(Color.White)
+            g.RotateTransform(90)
+            g.FillRectangle(Brushes.Black, idGen.CommonLibrary.getX_Coordinate(90, 60, 20), idGen.CommonLibrary.getY_Coordinate(90, 60, 20), 30, 10)
+            Assert.Equal(300, Count(bmp, New Rectangle(50, 20, 10, 30)))
+            Assert.Equal(0, Count(bmp, New Rectangle(0, 0, 100, 20)) + Count(bmp, New Rectangle(60, 0, 40, 100)))
+        End Using
+        For Each a In {0.0, 30.0, 200.0}
+            Dim m As New Drawing2D.Matrix()
+            m.Rotate(a)
+            Dim p() = {New PointF(idGen.CommonLibrary.getX_Coordinate(a, 120, 45), idGen.CommonLibrary.getY_Coordinate(a, 120, 45))}
+            m.TransformPoints(p)
+            Assert.Equal(120, p(0).X, 3)
+            Assert.Equal(45, p(0).Y, 3)
+        Next
+        Assert.True(idGen.CommonLibrary.IsValidNumber(" 12 "))
+        Assert.False(idGen.CommonLibrary.IsValidNumber("12a") Or idGen.CommonLibrary.IsValidNumber(Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub NumberBoxDropsLetters()
+        NewDatabase()
+        Dim main = FreshMainWindow()
+        CallPrivate(main, "cmdPrintCard_Click", main, EventArgs.Empty)
+        Dim frm = idGen.My.MyProject.Forms.frmPrintCard
+        Dim handled = Function(k As Char)
+                          Dim e As New KeyPressEventArgs(k)
+                          CallPrivate(frm, "txtMemberNoFrom_KeyPress", frm.txtMemberNoFrom, e)
+                          Return e.Handled
+                      End Function
+        Assert.True(handled("a"c))
+        Assert.True(handled("-"c))
+        Assert.False(handled("7"c))
+        Assert.False(handled(ChrW(8)))
+        Closing(frm, AddressOf frm.Close)
+    End Sub
+End Class
