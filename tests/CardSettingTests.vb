@@ -1,12 +1,4 @@
 Public Class CardSettingTests
-    Private Function Opened() As idGen.frmCardSetting
-        Return Application.OpenForms.OfType(Of idGen.frmCardSetting)().Last()
-    End Function
-
-    Private Sub Press(ByVal frm As idGen.frmCardSetting, ByVal keyData As Keys, ByVal ParamArray Results() As DialogResult)
-        Answer(Sub() CallPrivate(frm, "frmCardSetting_KeyDown", frm, New KeyEventArgs(keyData)), Results)
-    End Sub
-
     <Fact>
     Public Sub CardIsSavedListedModifiedExportedAndDeleted()
         NewDatabase()
@@ -14,7 +6,7 @@ Public Class CardSettingTests
         Dim strDir As String = Folder()
         Dim strBG As String = MakeImage(strDir & "/bg.png", Color.Red)
         idGen.ShowCardSettingForm(1)
-        Dim frm = Opened()
+        Dim frm = Opened(Of idGen.frmCardSetting)()
         frm.cmbCardID.Focus()
         frm.cmbCardID.Text = "STAFF"
         frm.txtWidth.Focus()
@@ -26,7 +18,7 @@ Public Class CardSettingTests
         Assert.Equal(300, CInt(Scalar("Select Width From tblCardSetting Where CardID='STAFF'")))
         Assert.Equal(IO.File.ReadAllBytes(strBG), Scalar("Select Picture From tblCardBG Where CardID='STAFF'"))
 
-        frm = Opened()
+        frm = Opened(Of idGen.frmCardSetting)()
         Assert.Equal({"STAFF"}, frm.cmbCardID.Items.Cast(Of String))
         frm.cmbCardID.SelectedItem = "STAFF"
         Assert.Equal({"Modify", "200", "40"}, {frm.lblOperation.Text, frm.txtHeight.Text, frm.picImage.Image.Width.ToString})
@@ -40,7 +32,7 @@ Public Class CardSettingTests
         Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal(320, CInt(Scalar("Select Width From tblCardSetting Where CardID='STAFF'")))
 
-        frm = Opened()
+        frm = Opened(Of idGen.frmCardSetting)()
         frm.cmbCardID.SelectedItem = "STAFF"
         Press(frm, Keys.Control Or Keys.D, DialogResult.Yes)
         Assert.Equal(0, CInt(Scalar("Select Count(*) From tblCardSetting")))
@@ -53,7 +45,7 @@ Public Class CardSettingTests
         Execute("Insert Into P_VeiwLayoutSetting (CardID,FieldSeqNo,FieldName) Values ('STAFF',1,'Name')")
         MainWindow()
         idGen.ShowCardSettingForm(1)
-        Dim frm = Opened()
+        Dim frm = Opened(Of idGen.frmCardSetting)()
         Press(frm, Keys.Control Or Keys.S)
         Assert.Equal("Card ID Should Not be Blank", Shown.Last())
         frm.cmbCardID.SelectedItem = "STAFF"

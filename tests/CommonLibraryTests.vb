@@ -1,53 +1,3 @@
-''' <summary>
-''' Pixel counts for the tests that look at what was drawn, and a main window to start from.
-''' </summary>
-Friend Module Ink
-    ''' <summary>
-    ''' The main window, once what earlier tests left has run out (see Closing).
-    ''' </summary>
-    Function FreshMainWindow() As idGen.MDIParent1
-        For k = 1 To 5
-            Threading.Thread.Sleep(50)
-            Pump()
-        Next
-        Return MainWindow()
-    End Function
-
-    ''' <summary>
-    ''' Runs an action that closes the MDI child. Under Mono a child closed outside a message loop is
-    ''' still sent messages that throw ObjectDisposedException, and with no ThreadException handler the
-    ''' test host then closes the main window, under the next test. So the child is hidden first,
-    ''' and those messages run out here with that exception ignored.
-    ''' </summary>
-    Sub Closing(ByVal frm As Form, ByVal action As Action)
-        Dim ignore As Threading.ThreadExceptionEventHandler = Sub(s, e)
-                                                                  If Not TypeOf e.Exception Is ObjectDisposedException Then Throw e.Exception
-                                                              End Sub
-        AddHandler Application.ThreadException, ignore
-        Try
-            frm.Hide()
-            action()
-            FreshMainWindow()
-        Finally
-            RemoveHandler Application.ThreadException, ignore
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' How many pixels of the area are red (R over 150, G and B under 100), or black when red is
-    ''' False (R, G and B under 90).
-    ''' </summary>
-    Function Count(ByVal bmp As Bitmap, ByVal r As Rectangle, Optional ByVal red As Boolean = False) As Integer
-        For x = r.Left To r.Right - 1
-            For y = r.Top To r.Bottom - 1
-                Dim c = bmp.GetPixel(x, y)
-                If If(red, c.R > 150 And c.G < 100 And c.B < 100, c.R < 90 And c.G < 90 And c.B < 90) Then Count += 1
-            Next
-        Next
-        Return Count
-    End Function
-End Module
-
 Public Class CommonLibraryTests
     <Fact>
     Public Sub RotatedDrawingLandsOnTheGivenCornerAndNumbersAreRead()
@@ -75,7 +25,7 @@ Public Class CommonLibraryTests
     <Fact>
     Public Sub NumberBoxDropsLetters()
         NewDatabase()
-        Dim main = FreshMainWindow()
+        Dim main = MainWindow()
         CallPrivate(main, "cmdPrintCard_Click", main, EventArgs.Empty)
         Dim frm = idGen.My.MyProject.Forms.frmPrintCard
         Dim handled = Function(k As Char)

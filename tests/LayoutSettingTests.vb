@@ -4,7 +4,7 @@ Public Class LayoutSettingTests
         NewDatabase()
         Execute("Insert Into tblCardSetting Values('STAFF',300,200,10,10,2,2)")
         Execute("Insert Into tblCardBG Values('STAFF',?)", IO.File.ReadAllBytes(MakeImage(IO.Path.GetTempFileName(), Color.White)))
-        Dim main = FreshMainWindow()
+        Dim main = MainWindow()
         ' Large enough for the whole preview to be on the screen.
         main.Size = New Size(1250, 950)
         CallPrivate(main, "cmdLayoutSetting_Click", main, EventArgs.Empty)

@@ -1,12 +1,4 @@
 Public Class MemberEntryTests
-    Private Function Opened() As idGen.frmMemberEntry
-        Return Application.OpenForms.OfType(Of idGen.frmMemberEntry)().Last()
-    End Function
-
-    Private Sub Press(ByVal frm As idGen.frmMemberEntry, ByVal keyData As Keys)
-        Answer(Sub() CallPrivate(frm, "frmMemberEntry_KeyDown", frm, New KeyEventArgs(keyData)), DialogResult.Yes)
-    End Sub
-
     ''' <summary>
     ''' A card with a layout of the given fields (FieldSeqNo, FieldName), and member type STUDENT.
     ''' </summary>
@@ -31,7 +23,7 @@ Public Class MemberEntryTests
         Dim strPhoto As String = MakeImage(strDir & "/photo.png", Color.Blue)
         MainWindow()
         idGen.ShowMemberEntryForm(1)
-        Dim frm = Opened()
+        Dim frm = Opened(Of idGen.frmMemberEntry)()
         frm.cmbCardID.SelectedItem = "STAFF"
         Assert.Equal({"Name", "Class"}, frm.GroupBox1.Controls.OfType(Of Label).Where(Function(l) l.Name.StartsWith("lbl")).Select(Function(l) l.Text))
         frm.cmbMemberType.SelectedItem = "STUDENT"
@@ -40,7 +32,7 @@ Public Class MemberEntryTests
         Field(frm, 1).Text = "Asha"
         Field(frm, 2).Text = "X"
         Choose(frm.StudentPhotoDia, strPhoto, Sub() frm.SetImage.PerformClick())
-        Press(frm, Keys.Control Or Keys.S)
+        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal("Asha X", Scalar("Select Fld1 || ' ' || Fld2 From tblMembers Where MemberID=42"))
         Assert.Equal(IO.File.ReadAllBytes(strPhoto), Scalar("Select Picture From tblMembersPhoto Where MemberType='STUDENT' And MemberID=42"))
         Assert.Equal({"43", "", "New"}, {frm.txtMemberID.Text, Field(frm, 1).Text, frm.lblOperation.Text})
@@ -53,12 +45,12 @@ Public Class MemberEntryTests
             Assert.Equal({40, 50, Color.Blue.ToArgb}, {bmp.Width, bmp.Height, bmp.GetPixel(5, 5).ToArgb})
         End Using
         Field(frm, 2).Text = "XI"
-        Press(frm, Keys.Control Or Keys.S)
+        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal("XI", Scalar("Select Fld2 From tblMembers Where MemberID=42"))
 
         frm.txtMemberID.Text = "42"
         Field(frm, 1).Focus()
-        Press(frm, Keys.Control Or Keys.D)
+        Press(frm, Keys.Control Or Keys.D, DialogResult.Yes)
         Assert.Equal("Do you want to delete this record?", Shown.Last())
         Assert.Equal(0, CInt(Scalar("Select (Select Count(*) From tblMembers Where MemberID=42) + (Select Count(*) From tblMembersPhoto)")))
     End Sub
@@ -71,18 +63,18 @@ Public Class MemberEntryTests
         Execute("Insert Into tblMemberType Values ('TEACHER','E')")
         MainWindow()
         idGen.ShowMemberEntryForm(1)
-        Dim frm = Opened()
-        Press(frm, Keys.Control Or Keys.S)
+        Dim frm = Opened(Of idGen.frmMemberEntry)()
+        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal("Card ID Should Not be Blank", Shown.Last())
         frm.cmbCardID.SelectedItem = "STAFF"
         frm.cmbCardID.SelectedItem = "GUEST"
         Assert.Equal({"Address"}, frm.GroupBox1.Controls.OfType(Of Label).Where(Function(l) l.Name.StartsWith("lbl")).Select(Function(l) l.Text))
-        Press(frm, Keys.Control Or Keys.S)
+        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal("Member Type Should Not be Blank", Shown.Last())
         frm.cmbMemberType.SelectedItem = "TEACHER"
         Field(frm, 3).Focus()
         Field(frm, 3).Text = "Town"
-        Press(frm, Keys.Control Or Keys.S)
+        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal("TEACHER 1 Town", Scalar("Select MemberType || ' ' || MemberID || ' ' || Fld3 From tblMembers"))
     End Sub
 End Class

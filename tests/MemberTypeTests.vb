@@ -1,25 +1,17 @@
 Public Class MemberTypeTests
-    Private Function Opened() As idGen.frmMemberType
-        Return Application.OpenForms.OfType(Of idGen.frmMemberType)().Last()
-    End Function
-
-    Private Sub Press(ByVal frm As idGen.frmMemberType, ByVal keyData As Keys)
-        Answer(Sub() CallPrivate(frm, "frmMemberType_KeyDown", frm, New KeyEventArgs(keyData)), DialogResult.Yes)
-    End Sub
-
     <Fact>
     Public Sub TypeIsSavedListedFoundPickedAndModified()
         NewDatabase()
         MainWindow()
         idGen.ShowMemberTypeForm(1)
-        Dim frm = Opened()
+        Dim frm = Opened(Of idGen.frmMemberType)()
         frm.txtMemberType.Focus()
         frm.txtMemberType.Text = "STAFF"
         frm.txtIDPrefix.Focus()
         frm.txtIDPrefix.Text = "S"
         Execute("Insert Into tblMemberType Values ('STUDENT','T'),('GUEST','G')")
-        Press(frm, Keys.Control Or Keys.S)
-        frm = Opened()
+        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
+        frm = Opened(Of idGen.frmMemberType)()
         Assert.Equal("GUEST G STAFF S STUDENT T", String.Join(" ", From r In {1, 2, 3} From c In {5, 6} Select frm.Grid.TextMatrix(r, c)))
         Assert.Equal(4, frm.Grid.Rows)
 
@@ -34,7 +26,7 @@ Public Class MemberTypeTests
         Assert.Equal({"STUDENT", "T", "Modify"}, {frm.txtMemberType.Text, frm.txtIDPrefix.Text, frm.lblOperation.Text})
         frm.txtIDPrefix.Focus()
         frm.txtIDPrefix.Text = "ST"
-        Press(frm, Keys.Control Or Keys.S)
+        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal("ST", Scalar("Select IDPrefix From tblMemberType Where MemberType='STUDENT'"))
         Assert.Equal(3, CInt(Scalar("Select Count(*) From tblMemberType")))
     End Sub
@@ -46,22 +38,22 @@ Public Class MemberTypeTests
         Execute("Insert Into tblMembers (MemberType,MemberID) Values ('STAFF',1)")
         MainWindow()
         idGen.ShowMemberTypeForm(1)
-        Dim frm = Opened()
+        Dim frm = Opened(Of idGen.frmMemberType)()
         frm.txtMemberType.Focus()
         frm.txtMemberType.Text = "STAFF"
-        Press(frm, Keys.Control Or Keys.S)
+        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal("Member Type Already Exists.", Shown.Last())
         frm.txtIDPrefix.Focus()
-        Press(frm, Keys.Control Or Keys.D)
+        Press(frm, Keys.Control Or Keys.D, DialogResult.Yes)
         Assert.Equal("Deletion Ristricted...! There are some entry of this Member Type is exists in Member Entry.", Shown.Last())
         frm.txtIDPrefix.Text = "SF"
-        Press(frm, Keys.Control Or Keys.S)
-        frm = Opened()
+        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
+        frm = Opened(Of idGen.frmMemberType)()
         frm.Grid.Focus()
         frm.Grid.Row = 1
         CallPrivate(frm, "Grid_KeyPressEvent", frm.Grid, New AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent(13))
-        Press(frm, Keys.Control Or Keys.D)
+        Press(frm, Keys.Control Or Keys.D, DialogResult.Yes)
         Assert.Equal("STAFF SF", Scalar("Select Group_Concat(MemberType || ' ' || IDPrefix) From tblMemberType"))
-        Assert.Equal(2, Opened().Grid.Rows)
+        Assert.Equal(2, Opened(Of idGen.frmMemberType)().Grid.Rows)
     End Sub
 End Class

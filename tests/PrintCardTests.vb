@@ -41,7 +41,7 @@ Public Class PrintCardTests
         Execute(ins, 202, "Bar", 10, 150, 180, 40, 0, 0)
         Execute(ins, 203, "ID", 10, 120, 180, 30, 0, 0)
         Execute(ins, 2, "Side", 290, 20, 150, 20, 0, 90)
-        Dim main = FreshMainWindow()
+        Dim main = MainWindow()
         CallPrivate(main, "cmdPrintCard_Click", main, EventArgs.Empty)
         Dim frm = idGen.My.MyProject.Forms.frmPrintCard
         Pump()

@@ -90,6 +90,54 @@ Module TestHelpers
     End Function
 
     ''' <summary>
+    ''' The form of that type opened last, as the program opened it.
+    ''' </summary>
+    Public Function Opened(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>
+    ''' Presses keys on the form through its KeyDown handler, answering the message boxes shown.
+    ''' </summary>
+    Public Sub Press(ByVal frm As Form, ByVal Key As Keys, ByVal ParamArray Results() As DialogResult)
+        Answer(Sub() CallPrivate(frm, frm.Name & "_KeyDown", frm, New KeyEventArgs(Key)), Results)
+    End Sub
+
+    ''' <summary>
+    ''' Runs an action that closes the MDI child. Under Mono a child closed outside a message loop is
+    ''' still sent messages that throw ObjectDisposedException, and with no ThreadException handler the
+    ''' test host then closes the main window, under the next test. So the child is hidden first,
+    ''' and those messages run out here with that exception ignored.
+    ''' </summary>
+    Sub Closing(ByVal frm As Form, ByVal action As Action)
+        Dim ignore As Threading.ThreadExceptionEventHandler = Sub(s, e)
+                                                                  If Not TypeOf e.Exception Is ObjectDisposedException Then Throw e.Exception
+                                                              End Sub
+        AddHandler Application.ThreadException, ignore
+        Try
+            frm.Hide()
+            action()
+            MainWindow()
+        Finally
+            RemoveHandler Application.ThreadException, ignore
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' How many pixels of the area are red (R over 150, G and B under 100), or black when red is
+    ''' False (R, G and B under 90).
+    ''' </summary>
+    Function Count(ByVal bmp As Bitmap, ByVal r As Rectangle, Optional ByVal red As Boolean = False) As Integer
+        For x = r.Left To r.Right - 1
+            For y = r.Top To r.Bottom - 1
+                Dim c = bmp.GetPixel(x, y)
+                If If(red, c.R > 150 And c.G < 100 And c.B < 100, c.R < 90 And c.G < 90 And c.B < 90) Then Count += 1
+            Next
+        Next
+        Return Count
+    End Function
+
+    ''' <summary>
     ''' Lets the form's pending events run.
     ''' </summary>
     Public Sub Pump()

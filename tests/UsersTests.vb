@@ -1,19 +1,11 @@
 Public Class UsersTests
-    Private Shared Function Open(Of T As Form)() As T
-        Return Application.OpenForms.OfType(Of T)().Last()
-    End Function
-
-    Private Shared Sub Press(ByVal frm As Form, ByVal Key As Keys, ByVal ParamArray Results() As DialogResult)
-        Answer(Sub() CallPrivate(frm, frm.Name & "_KeyDown", frm, New KeyEventArgs(Key)), Results)
-    End Sub
-
     ''' <summary>
     ''' Opens User Registration from the main window and types the user ID; a new user gets an
     ''' operator's name and password (the ID in lower case).
     ''' </summary>
     Private Shared Function UserForm(ByVal UserID As String) As idGen.frmUserCreation
         CallPrivate(MainWindow(), "cmdUsers_Click", Nothing, EventArgs.Empty)
-        Dim frm = Open(Of idGen.frmUserCreation)()
+        Dim frm = Opened(Of idGen.frmUserCreation)()
         frm.txtUserID.Focus()
         frm.txtUserID.Text = UserID
         frm.txtUserName.Focus()
@@ -31,7 +23,7 @@ Public Class UsersTests
     ''' </summary>
     Private Shared Function Grant(ByVal UserID As String, ByVal Service As Integer, ByVal ParamArray Rights() As String) As idGen.frmServiceAuthentication
         CallPrivate(MainWindow(), "cmdAuthentication_Click", Nothing, EventArgs.Empty)
-        Dim frm = Open(Of idGen.frmServiceAuthentication)()
+        Dim frm = Opened(Of idGen.frmServiceAuthentication)()
         frm.cmbUserID.SelectedItem = UserID
         frm.cmbService.SelectedIndex = Service
         For Each strRight In Rights
@@ -65,7 +57,7 @@ Public Class UsersTests
         Assert.Equal(0L, Scalar("Select (Select Count(*) From tblUsers Where UserID='OP1')+(Select Count(*) From tblUserRights)"))
         Assert.Equal({"User ID Should Not be Blank", "Do you want to save this new record?", "Do you want to save the changes of this record?",
                       "Do you want to delete this record?", "Do you want to delete this record?"}, Shown)
-        Open(Of idGen.frmUserCreation)().Close()
+        Opened(Of idGen.frmUserCreation)().Close()
     End Sub
 
     <Fact>
@@ -91,13 +83,13 @@ Public Class UsersTests
     Public Sub NewOperatorLogsInAndIsRefusedWhatIsNotGranted()
         NewDatabase()
         Press(UserForm("CLERK"), Keys.Control Or Keys.S, DialogResult.Yes)
-        Open(Of idGen.frmUserCreation)().Close()
+        Opened(Of idGen.frmUserCreation)().Close()
         Grant("CLERK", 0, "chkDisplay").Close()
         Grant("CLERK", 5, "chkPrint").Close()
         LoginTests.Login("CLERK", "clerk")
         Assert.Equal("cmdCardSetting,cmdPrintCard,cmdAbtProduct,cmdExit", LoginTests.EnabledButtons())
         CallPrivate(MainWindow(), "cmdCardSetting_Click", Nothing, EventArgs.Empty)
-        Dim frm = Open(Of idGen.frmCardSetting)()
+        Dim frm = Opened(Of idGen.frmCardSetting)()
         frm.cmbCardID.Text = "STAFF"
         frm.txtWidth.Text = "300"
         Answer(Sub() CallPrivate(frm, "SaveData"))

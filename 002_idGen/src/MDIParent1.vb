@@ -98,7 +98,6 @@ Public Class MDIParent1
         End If
     End Sub
 
-    ' Each child gets its MDI parent before Show (see ShowUserCreationForm).
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
         ExitPointFromSoftware()
     End Sub
@@ -108,6 +107,7 @@ Public Class MDIParent1
     Private Sub cmdCardSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCardSetting.Click
         ShowCardSettingForm(1)
     End Sub
+    ' Each child gets its MDI parent before Show (see ShowUserCreationForm).
     Private Sub cmdLayoutSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLayoutSetting.Click
         frmViewLayoutSetting.MdiParent = Me
         frmViewLayoutSetting.Show()
