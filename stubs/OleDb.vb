@@ -134,6 +134,14 @@ Namespace Global.System.Data.OleDb
             End Get
         End Property
 
+        Public Sub Close()
+            Rows.Clear()
+        End Sub
+
+        Public Function GetValue(ByVal i As Integer) As Object
+            Return Rows(Current)(i)
+        End Function
+
         ' Each typed getter takes only a column of its own type, as the OleDb reader does.
         Public Function GetString(ByVal i As Integer) As String
             Return DirectCast(Rows(Current)(i), String)

@@ -56,6 +56,19 @@ Public Class CardSettingTests
         frm.txtWidth.Text = "310"
         Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal(310, CInt(Scalar("Select Width From tblCardSetting Where CardID='STAFF'")))
+
+        ' So it does after a delete refused for want of the right.
+        idGen.ModuleLinkLibrary.G__CURRENT_UID = "CLERK"
+        Execute("Insert Into tblUserRights Values ('CLERK',101,'Y','Y','N','Y','Y')")
+        idGen.ShowCardSettingForm(1)
+        frm = Opened(Of idGen.frmCardSetting)()
+        frm.cmbCardID.SelectedItem = "STAFF"
+        frm.txtWidth.Focus()
+        Press(frm, Keys.Control Or Keys.D)
+        Assert.Equal("You are not authorised to delete Card Setting.", Shown.Last())
+        frm.txtWidth.Text = "320"
+        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
+        Assert.Equal(320, CInt(Scalar("Select Width From tblCardSetting Where CardID='STAFF'")))
     End Sub
 End Class
 

@@ -37,6 +37,11 @@ Public Class ImportDataTests
         Assert.Equal("Asha Rao/VII Ravi Kumar/VIII Meena Das/", Scalar("Select group_concat(Fld1||'/'||Fld3,' ') From (Select * From tblMembers Where MemberType='STUDENT' Order By MemberID)"))
         Assert.Equal(IO.File.ReadAllBytes(IO.Path.Combine(strFolder, "2.JPG")), Scalar("Select Picture From tblMembersPhoto Where MemberType='STUDENT' And MemberID=2"))
         Assert.Equal(2L, Scalar("Select Count(*) From tblMembersPhoto"))
+
+        ' Saved again under another member type: TEACHER 1 is updated, 2 and 3 are added.
+        frm.cmbMemberType.SelectedItem = "TEACHER"
+        Answer(Sub() CallPrivate(frm, "cmdSave_Click", Nothing, EventArgs.Empty), DialogResult.Yes)
+        Assert.Equal("Asha Rao/VII Ravi Kumar/VIII Meena Das/", Scalar("Select group_concat(Fld1||'/'||Fld3,' ') From (Select * From tblMembers Where MemberType='TEACHER' Order By MemberID)"))
     End Sub
 
     <Fact>

@@ -11,7 +11,8 @@ Public Class IntactToolsTests
     End Sub
 
     ''' <summary>
-    ''' Writes the lines to the library's cookie file, runs the action and returns the file's lines.
+    ''' Writes the lines to the library's cookie file (Nothing: no file), runs the action and returns
+    ''' the file's lines.
     ''' In Mono's test host My.Application.Info.DirectoryPath is the GAC folder of
     ''' Microsoft.VisualBasic (no entry assembly, and GetCallingAssembly gives that one); it is
     ''' pointed at IntactTools.dll's folder, which is xunit's shadow copy, not the test output.
@@ -20,17 +21,17 @@ Public Class IntactToolsTests
         Dim app = GetType(IT).Assembly.GetType("IntactTools.My.MyProject").GetProperty("Application", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing)
         GetType(ApplicationBase).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(f) f.FieldType Is GetType(AssemblyInfo)).SetValue(app, New AssemblyInfo(GetType(IT).Assembly))
         Dim file As String = IO.Path.Combine(app.Info.DirectoryPath, "IntactCoockiesCurEnv.Txt")
-        IO.File.WriteAllLines(file, Lines)
+        If Lines Is Nothing Then IO.File.Delete(file) Else IO.File.WriteAllLines(file, Lines)
         action()
         Return IO.File.ReadAllLines(file)
     End Function
 
     <Fact>
     Public Sub CookieKeepsEncodedValue()
-        WithCookies({}, Sub()
-                            IT.AddCoockieEncripted("LT", IT.Encrypt_v1("2030"))
-                            Assert.Equal("2030", IT.Decrypt_v1(IT.GetCoockieEncripted("LT")))
-                        End Sub)
+        WithCookies(Nothing, Sub()
+                                 Answer(Sub() IT.AddCoockieEncripted("LT", IT.Encrypt_v1("2030")))
+                                 Assert.Equal("2030", IT.Decrypt_v1(IT.GetCoockieEncripted("LT")))
+                             End Sub)
     End Sub
 
     <Fact>
@@ -65,6 +66,7 @@ Public Class IntactToolsTests
     Public Sub RupeesAndPaisa()
         Assert.Equal("Twelve Rupees. And Fifty Paisa.", IT.NumWord(12.5))
         Assert.Equal("One Lakh Rupees. And Five Paisa.", IT.NumWord(100000.05))
+        Assert.Equal("Twelve Rupees. And Thirty Four Paisa.", IT.NumWord(12.345))
         Assert.Equal("Seven Rupees.", IT.NumWord(7))
     End Sub
 End Class

@@ -43,5 +43,20 @@ Public Class LayoutSettingTests
         Closing(frm, Sub() Answer(Sub() CallPrivate(frm, "cmdDelete_Click", frm, EventArgs.Empty), DialogResult.Yes))
         Assert.Equal(0L, Scalar("Select Count(*) From P_VeiwLayoutSetting"))
         Assert.True(frm.IsDisposed)
+
+        ' A user who may add but not modify cannot save over a saved field.
+        idGen.ModuleLinkLibrary.G__CURRENT_UID = "CLERK"
+        Execute("Insert Into tblUserRights Values ('CLERK',102,'Y','N','Y','Y','Y')")
+        Execute("Insert Into P_VeiwLayoutSetting Values ('STAFF',3,'Name',100,20,150,30,'Left','Verdana',10,'N','N','N',0,0,0,0)")
+        CallPrivate(main, "cmdLayoutSetting_Click", main, EventArgs.Empty)
+        frm = idGen.My.MyProject.Forms.frmViewLayoutSetting
+        Pump()
+        frm.cmbCardID.SelectedItem = "STAFF"
+        frm.cmbFieldSeqNo.SelectedIndex = 2
+        frm.txtLeftPosition.Text = "5"
+        Answer(Sub() CallPrivate(frm, "cmdSave_Click", frm, EventArgs.Empty), DialogResult.Yes)
+        Assert.Equal("You are not authorised to modify Layout Setting.", Shown.Last())
+        Assert.Equal(100L, Scalar("Select LeftPosition From P_VeiwLayoutSetting"))
+        Closing(frm, AddressOf frm.Close)
     End Sub
 End Class

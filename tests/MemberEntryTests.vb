@@ -48,8 +48,10 @@ Public Class MemberEntryTests
         Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal("XI", Scalar("Select Fld2 From tblMembers Where MemberID=42"))
 
+        ' A photo chosen for the member deleted is not stored.
         frm.txtMemberID.Text = "42"
         Field(frm, 1).Focus()
+        Choose(frm.StudentPhotoDia, strPhoto, Sub() frm.SetImage.PerformClick())
         Press(frm, Keys.Control Or Keys.D, DialogResult.Yes)
         Assert.Equal("Do you want to delete this record?", Shown.Last())
         Assert.Equal(0, CInt(Scalar("Select (Select Count(*) From tblMembers Where MemberID=42) + (Select Count(*) From tblMembersPhoto)")))

@@ -22,7 +22,12 @@ Public Class MemberTypeTests
         CallPrivate(frm, "frmMemberType_KeyDown", frm, New KeyEventArgs(Keys.Down))
         CallPrivate(frm, "txtDesignation_KeyDown", frm.txtMemberType, New KeyEventArgs(Keys.Down))
         Assert.Equal(3, frm.Grid.Row)
-        CallPrivate(frm, "Grid_KeyPressEvent", frm.Grid, New AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent(13))
+        ' The key 1 picks the row; Enter and the letters do not.
+        For Each intKey In {13, Asc("s")}
+            CallPrivate(frm, "Grid_KeyPressEvent", frm.Grid, New AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent(intKey))
+        Next
+        Assert.Equal("New", frm.lblOperation.Text)
+        CallPrivate(frm, "Grid_KeyPressEvent", frm.Grid, New AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent(Asc("1")))
         Assert.Equal({"STUDENT", "T", "Modify"}, {frm.txtMemberType.Text, frm.txtIDPrefix.Text, frm.lblOperation.Text})
         frm.txtIDPrefix.Focus()
         frm.txtIDPrefix.Text = "ST"
@@ -51,7 +56,7 @@ Public Class MemberTypeTests
         frm = Opened(Of idGen.frmMemberType)()
         frm.Grid.Focus()
         frm.Grid.Row = 1
-        CallPrivate(frm, "Grid_KeyPressEvent", frm.Grid, New AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent(13))
+        CallPrivate(frm, "Grid_KeyPressEvent", frm.Grid, New AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent(Asc("1")))
         Press(frm, Keys.Control Or Keys.D, DialogResult.Yes)
         Assert.Equal("STAFF SF", Scalar("Select Group_Concat(MemberType || ' ' || IDPrefix) From tblMemberType"))
         Assert.Equal(2, Opened(Of idGen.frmMemberType)().Grid.Rows)

@@ -33,7 +33,8 @@ Public Class PrintCardTests
             Execute("Insert Into tblMembers (MemberType,MemberID,Fld1,Fld2) Values('EMP',?,?,'Side')", i, "Name " & i)
             Execute("Insert Into tblMembersPhoto Values('EMP',?,?)", i, IO.File.ReadAllBytes(MakeImage(IO.Path.GetTempFileName(), Color.Green)))
         Next
-        Execute("Insert Into tblMembers (MemberType,MemberID,Fld1) Values('GUEST',9,'Guest')")
+        ' The guest's field 2 is empty (null).
+        Execute("Insert Into tblMembers (MemberType,MemberID,Fld1,Fld2) Values('GUEST',9,'Guest',NULL)")
         ' Name in red, photo, bar code, member ID, and field 2 turned 90 degrees at the right edge.
         Dim ins = "Insert Into P_VeiwLayoutSetting Values('STAFF',?,?,?,?,?,?,'Left','DejaVu Sans',12,'N','N','N',?,0,0,?)"
         Execute(ins, 1, "Name", 10, 10, 180, 30, 255, 0)

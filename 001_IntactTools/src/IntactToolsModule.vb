@@ -109,7 +109,7 @@ Module IntactToolsModule
 
       namefile = My.Application.Info.DirectoryPath & "\" & "IntactCoockiesCurEnv.Txt"
       Try
-         ReadFile = New StreamReader(namefile)
+         ReadFile = New StreamReader(New FileStream(namefile, FileMode.OpenOrCreate))
          Do While Not True = ReadFile.EndOfStream
             strCurText = ReadFile.ReadLine
             iCounter = iCounter + 1
@@ -212,7 +212,7 @@ Module IntactToolsModule
       sDec = InStr(strTemp, ".")
       If sDec > 0 Then
          sDec = Len(strTemp) - sDec
-         strTemp = Right(strTemp, sDec)
+         strTemp = Left(Right(strTemp, sDec), 2)
          If Len(strTemp) = 1 Then strTemp = strTemp & "0"
          mnum = strTemp
          temp = _NumWordInt(mnum)
@@ -278,7 +278,7 @@ Module IntactToolsModule
 
       tens(1) = "Twenty"
       tens(2) = "Thirty"
-      tens(3) = "Fourty"
+      tens(3) = "Forty"
       tens(4) = "Fifty"
       tens(5) = "Sixty"
       tens(6) = "Seventy"

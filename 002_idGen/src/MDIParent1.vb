@@ -24,13 +24,13 @@ Public Class MDIParent1
         CommandSQL = Nothing
         CommandSQL = New OleDbCommand("Select FieldValue From P_EnvironmentSetup Where FieldDetail='Cur_Date'", G__CONNECTION)
         G__CUR_DATE = Date.Parse(Trim(CommandSQL.ExecuteScalar))
-        If G__CUR_DATE < G__ADMIN_LOCK_DATE Then
-            G__CUR_DATE = G__ADMIN_LOCK_DATE
-        End If
 
         CommandSQL = New OleDbCommand("Select FieldValue From P_EnvironmentSetup Where FieldDetail='Admin_Lock_Date'", G__CONNECTION)
         G__ADMIN_LOCK_DATE = Date.Parse(Trim(Decrypt_v1(CommandSQL.ExecuteScalar)))
         CommandSQL = Nothing
+        If G__CUR_DATE < G__ADMIN_LOCK_DATE Then
+            G__CUR_DATE = G__ADMIN_LOCK_DATE
+        End If
 
         SetLicenseEnv()
         lblDate.Text = "[" & Format(G__CUR_DATE, "dd-MMM-yyyy") & "]"
@@ -55,10 +55,11 @@ Public Class MDIParent1
         End If
 
         frmLogin.ShowDialog()
-        ' frmLogin reports a cancelled login through USEANDTHROW; it is cleared here so a later
-        ' reader does not see the old value.
+        ' frmLogin reports a cancelled login through USEANDTHROW; it is cleared here, and the
+        ' program ends, as no user is logged in.
         If Trim(USEANDTHROW) = "Cancel" Then
             USEANDTHROW = ""
+            End
         Else
             Me.lblUser.Text = Trim(G__CURRENT_UNAME)
             ' Only type "A" shows as Admin; every other code shows Operator.

@@ -265,6 +265,7 @@ Module ViewLayoutSetting
         End If
         cmdDBCommand = Nothing
         dtrDBDataReader = Nothing
+        dbcConnection.Close()
         Return strValue
     End Function
 

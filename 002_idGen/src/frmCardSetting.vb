@@ -149,6 +149,7 @@ Public Class frmCardSetting
             Exit Sub
         ElseIf Perm.Delete <> "Y" And Me.ByteOperation = 3 Then
             MsgBox("You are not authorised to delete Card Setting.", MsgBoxStyle.Information)
+            Me.ByteOperation = 2
             Exit Sub
         End If
 
@@ -158,6 +159,7 @@ Public Class frmCardSetting
         If Trim(Me.cmbCardID.Text) = "" Then
             MsgBox("Card ID Should Not be Blank", MsgBoxStyle.Critical)
             Me.cmbCardID.Focus()
+            If Me.ByteOperation = 3 Then Me.ByteOperation = 2
             objConn.Close()
             Exit Sub
         End If
@@ -317,7 +319,7 @@ Public Class frmCardSetting
             objCmds.ExecuteNonQuery()
 
             objCmds = New OleDbCommand("Insert Into tblCardBG (CardID,Picture) Values(?,?)", objConn)
-            objCmds.Parameters.Add(New OleDbParameter("@CardID", Me.cmbCardID.Text))
+            objCmds.Parameters.Add(New OleDbParameter("@CardID", Trim(Me.cmbCardID.Text)))
             objCmds.Parameters.Add(New OleDbParameter("@Picture", ImageInBytes))
             objCmds.Transaction = objTrn
             objCmds.ExecuteNonQuery()
@@ -348,6 +350,8 @@ Public Class frmCardSetting
                 g.DrawImage(picImage.Image, 0, 0, picImage.Image.Width, picImage.Image.Height)
                 ' ".png" is always added to the chosen name.
                 Img.Save(Trim(SaveFileDialog1.FileName) & ".png")
+                g.Dispose()
+                Img.Dispose()
 
             Catch ex As Exception
 

@@ -17,6 +17,7 @@ Public Class frmClearDatabasePanel
             cmbCardID.Items.Add(aRes.GetString(0))
         End While
         aCmd = Nothing
+        aRes.Close()
         aRes = Nothing
         aCmd = New OleDb.OleDbCommand("Select MemberType From tblMemberType", aCon)
         aRes = aCmd.ExecuteReader
@@ -116,6 +117,7 @@ Public Class frmClearDatabasePanel
         End If
 
         ShowQuit(3)
+        If MYQUIT <> 1 Then aCon.Close()
         If MYQUIT = 1 Then
             Dim aTransaction As OleDb.OleDbTransaction
             aTransaction = aCon.BeginTransaction
@@ -171,6 +173,7 @@ Public Class frmClearDatabasePanel
         End If
 
         ShowQuit(3)
+        If MYQUIT <> 1 Then aCon.Close()
         If MYQUIT = 1 Then
             Dim aTransaction As OleDb.OleDbTransaction
             aTransaction = aCon.BeginTransaction

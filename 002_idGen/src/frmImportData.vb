@@ -27,6 +27,7 @@ Public Class frmImportData
         Loop
 
         oCm = Nothing
+        oRsReader.Close()
         oRsReader = Nothing
 
         oCm = New OleDbCommand("Select MemberType From tblMemberType", oCn)
@@ -176,7 +177,8 @@ Public Class frmImportData
         Do While Trim(oXls.Cells.Range("A" & Trim(Str(iRowIndex))).Value) <> ""
             DGrid.RowCount = DGrid.RowCount + 1
             DGrid(3, DGrid.RowCount - 1).Value = Trim(oXls.Cells.Range("A" & Trim(Str(iRowIndex))).Value)
-            ' New or Mod is fixed here, using the member type selected at retrieval time.
+            ' New or Mod is shown here for the member type selected now; SaveData decides it
+            ' again when it saves.
             If isExistsID(cmbMemberType.Text, DGrid(3, DGrid.RowCount - 1).Value) = True Then
                 DGrid(1, DGrid.RowCount - 1).Value = "Mod"
             Else
@@ -204,9 +206,9 @@ Public Class frmImportData
         NumOfPhoto = 0
         Do While i < DGrid.RowCount
             Try
-                ' Image.FromFile throws when the file is missing or is not an image. The catch
+                ' Reading throws when the file is missing or is not an image. The catch
                 ' marks the row "X" and clears its path, so SaveImg skips it.
-                DGrid(4, i).Value = Image.FromFile(Trim(lblBackupFolder.Text) & Trim(DGrid(3, i).Value) & "." & Trim(cmbExtension.Text))
+                DGrid(4, i).Value = GetImageFromRawdata(GetRawdataOfImage(Trim(lblBackupFolder.Text) & Trim(DGrid(3, i).Value) & "." & Trim(cmbExtension.Text)))
                 DGrid(2, i).Value = "OK"
                 DGrid(0, i).Value = (Trim(lblBackupFolder.Text) & Trim(DGrid(3, i).Value) & "." & Trim(cmbExtension.Text))
                 ' Rows with a photo are made 100 high so the stretched image is visible. Rows
@@ -275,6 +277,11 @@ Public Class frmImportData
             oCn.Close()
             Exit Sub
         End If
+
+        ' The member type may have changed since the data was retrieved.
+        For i As Integer = 0 To DGrid.RowCount - 1
+            DGrid(1, i).Value = IIf(isExistsID(cmbMemberType.Text, DGrid(3, i).Value) = True, "Mod", "New")
+        Next
 
         Trans = oCn.BeginTransaction
         Try

@@ -37,6 +37,7 @@ Public Class frmMemberEntry
             cmbCardID.Items.Add(Reader.GetString(0))
         Loop
         Comm = Nothing
+        Reader.Close()
         Reader = Nothing
 
         Comm = New OleDb.OleDbCommand("Select MemberType From tblMemberType", Con)
@@ -192,6 +193,7 @@ Public Class frmMemberEntry
 
         ' ShowQuit asks for confirmation and reports the answer in MYQUIT, where 1 means go ahead.
         ShowQuit(ByteOperation)
+        If MYQUIT <> 1 Then Con.Close()
         If MYQUIT = 1 Then
             Dim Trans As OleDb.OleDbTransaction = Con.BeginTransaction()
             Try
@@ -258,8 +260,9 @@ Public Class frmMemberEntry
                 Con.Close()
 
                 ' The photo is written after the member row is committed, on its own connection
-                ' and transaction. A failed photo save therefore does not undo the member row.
-                SaveImg()
+                ' and transaction. A failed photo save therefore does not undo the member row. A
+                ' deleted member gets no photo.
+                If ByteOperation <> 3 Then SaveImg()
 
             Catch Ex As Exception
                 MsgBox(Ex.Message)
@@ -341,6 +344,8 @@ Public Class frmMemberEntry
         End While
         ByteOperation = 1
         lblOperation.Text = "New"
+        ' The photo file chosen for the member saved is not saved again for the next.
+        picImage.ImageLocation = Nothing
         txtMemberID.Focus()
     End Sub
 
@@ -479,6 +484,8 @@ Public Class frmMemberEntry
                 MyGraphics.DrawImage(picImage.Image, 0, 0, picImage.Image.Width, picImage.Image.Height)
                 ' ".png" is always appended to the chosen name.
                 MyImage.Save(Trim(SaveFileDialog1.FileName) & ".png")
+                MyGraphics.Dispose()
+                MyImage.Dispose()
             Catch Ex As Exception
                 MsgBox(Ex.Message)
                 Exit Sub

@@ -80,7 +80,7 @@ Public Class frmMemberType
         objConMemberType.Close()
     End Sub
     Private Sub Grid_KeyPressEvent(ByVal sender As System.Object, ByVal e As AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent) Handles Grid.KeyPressEvent
-        Dim intKeyAscii As Short = Asc(e.keyAscii)
+        Dim intKeyAscii As Short = e.keyAscii
         Select Case intKeyAscii
             Case vbKey1
                 ByteOperation = 2
@@ -202,6 +202,7 @@ Public Class frmMemberType
 
         ' The save only runs when ShowQuit leaves MYQUIT at 1.
         ShowQuit(ByteOperation)
+        If MYQUIT <> 1 Then objConMemberType.Close()
 
         If MYQUIT = 1 Then
             'Begin Transaction

@@ -29,6 +29,7 @@ Public Class frmPrintCard
         While rd.Read
             cmbCardID.Items.Add(rd.GetString(0))
         End While
+        rd.Close()
 
         cmd = New OleDbCommand("Select MemberType From tblMemberType", cn)
         rd = cmd.ExecuteReader
@@ -190,6 +191,7 @@ Public Class frmPrintCard
                                                     getY_Coordinate(cap.Rotation, LeftMarg + cap.LeftPosition, YCo_ordinate + cap.TopPositon), _
                                                     cap.Width, cap.Height), _
                                             cap.Alignment)
+                        BarCodeFont.Dispose()
                     ElseIf cap.FieldSeqNo = 203 Then
                         Gr.DrawString(Trim(GetIDPrefix(Grid.Item(2, iRw).Value)) & Trim(Grid.Item(1, iRw).Value), _
                                         cap.fntFont, cap.FBrush, _
@@ -226,6 +228,8 @@ Public Class frmPrintCard
                             ' of "cards" gives "cards1.png", "cards2.png" and so on.
                             PrintBmp.Save(Trim(lblPath.Text) & Trim(Str(Page)) & ".png")
                             Page = Page + 1
+                            Gr.Dispose()
+                            PrintBmp.Dispose()
                             PrintBmp = Nothing
                             Gr = Nothing
                         End If
@@ -249,6 +253,8 @@ Public Class frmPrintCard
         ' never ran for it.
         If Trim(lblPath.Text) <> "" And chkPrintToFile.Checked = True Then
             PrintBmp.Save(Trim(lblPath.Text) & Trim(Str(Page)) & ".png")
+            Gr.Dispose()
+            PrintBmp.Dispose()
             PrintBmp = Nothing
             Gr = Nothing
         End If
@@ -275,7 +281,8 @@ Public Class frmPrintCard
             cmd.Parameters.Add(New OleDbParameter("@MemberID", MemberID))
             dtRd = cmd.ExecuteReader
             If dtRd.Read Then
-                strVal = dtRd.GetString(0)
+                ' An empty (null) field prints as blank.
+                strVal = dtRd.GetValue(0).ToString
             End If
             cmd = Nothing
             dtRd = Nothing
@@ -416,6 +423,7 @@ Public Class frmPrintCard
                 Grid.Item(2, Grid.RowCount - 1).Value = rd.GetString(1)
             End While
         End If
+        cn.Close()
 
     End Sub
 

@@ -20,6 +20,7 @@ Public Class frmViewLayoutSetting
         While dr.Read
             cmbCardID.Items.Add(dr.GetString(0))
         End While
+        cn.Close()
 
         ' The Yes/No items set in the designer are replaced with sequence numbers 1 to 20 plus the
         ' three special fields.
@@ -140,6 +141,7 @@ Public Class frmViewLayoutSetting
 
         If Perm.Delete <> "Y" And byteOperation = 3 Then
             MsgBox("You are not authorised to delete Layout Setting.", MsgBoxStyle.Information)
+            byteOperation = 2
             Exit Sub
         End If
         cn = New Data.OleDb.OleDbConnection
@@ -254,6 +256,7 @@ Public Class frmViewLayoutSetting
                 byteOperation = 2
             End If
         End If
+        cn.Close()
     End Sub
 
     ''' <summary>
@@ -343,8 +346,11 @@ Public Class frmViewLayoutSetting
         End If
     End Sub
 
+    ''' <summary>
+    ''' Saves in the mode PrintData set: Modify for a saved field, otherwise New.
+    ''' </summary>
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        byteOperation = 1
+        If byteOperation <> 2 Then byteOperation = 1
         SaveData()
     End Sub
 
@@ -429,6 +435,7 @@ Public Class frmViewLayoutSetting
                                      getY_Coordinate(Val(txtRotation.Text), Val(txtLeftPosition.Text), _
                                                      Val(txtTopPosition.Text)), Val(txtWidth.Text), _
                                                      Val(txtHeight.Text)), f)
+            objFont.Dispose()
         ElseIf Trim(cmbFieldSeqNo.Text) = "Photo" Then
             ' The photo is previewed with the hidden PictureBox1 image, placed at the raw left and
             ' top values.
@@ -445,6 +452,9 @@ Public Class frmViewLayoutSetting
                                                      Val(txtHeight.Text)), f)
 
         End If
+        i.Dispose()
+        drawingBrush.Dispose()
+        f.Dispose()
 
     End Sub
 
