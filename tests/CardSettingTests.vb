@@ -90,22 +90,15 @@ Module FileDialogs
     Public Sub Choose(ByVal dlg As FileDialog, ByVal strFile As String, ByVal action As Action)
         dlg.FileName = strFile
         Dim intTicks As Integer
-        Dim tmr As New Timer With {.Interval = 50}
         ' Mono's dialog makes thumbnails of the folder's pictures on a thread that a click while it
         ' works deadlocks, so the click waits a few ticks.
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
-                                     If f.Visible AndAlso f.GetType().Name = "DialogForm" Then
-                                         intTicks += 1
-                                         If intTicks > 5 Then f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-        Try
-            action()
-        Finally
-            tmr.Dispose()
-        End Try
+        WhileTicking(action, 50, Sub(tmr)
+                                     For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+                                         If f.Visible AndAlso f.GetType().Name = "DialogForm" Then
+                                             intTicks += 1
+                                             If intTicks > 5 Then f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
+                                         End If
+                                     Next
+                                 End Sub)
     End Sub
 End Module

@@ -4,18 +4,11 @@ Public Class PrintCardTests
     ''' preview) to answer, as a user would.
     ''' </summary>
     Friend Shared Sub AnswerDialog(ByVal action As Action, ByVal answer As Action(Of Form))
-        Dim tmr As New Timer With {.Interval = 300}
-        AddHandler tmr.Tick, Sub()
-                                 ' The last one opened: Mono may leave its printing progress dialog listed.
-                                 Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) Not x.IsDisposed AndAlso x.Modal AndAlso x.Visible)
-                                 If f IsNot Nothing Then tmr.Stop() : answer(f)
-                             End Sub
-        tmr.Start()
-        Try
-            action()
-        Finally
-            tmr.Dispose()
-        End Try
+        WhileTicking(action, 300, Sub(tmr)
+                                      ' The last one opened: Mono may leave its printing progress dialog listed.
+                                      Dim f = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) Not x.IsDisposed AndAlso x.Modal AndAlso x.Visible)
+                                      If f IsNot Nothing Then tmr.Stop() : answer(f)
+                                  End Sub)
     End Sub
 
     Private Shared Sub ClickOK(ByVal f As Form)

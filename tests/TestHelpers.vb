@@ -66,20 +66,27 @@ Module TestHelpers
     ''' </summary>
     Public Sub Answer(ByVal action As Action, ByVal ParamArray Results() As DialogResult)
         Dim queue As New Queue(Of DialogResult)(Results)
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
-                                     If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                                         Shown.Add(MessageText(f))
-                                         f.DialogResult = If(queue.Count > 0, queue.Dequeue(), DialogResult.OK)
-                                     End If
-                                 Next
-                             End Sub
+        WhileTicking(action, 50, Sub(tmr)
+                                     For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+                                         If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                             Shown.Add(MessageText(f))
+                                             f.DialogResult = If(queue.Count > 0, queue.Dequeue(), DialogResult.OK)
+                                         End If
+                                     Next
+                                 End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action while a timer calls tick every interval (ms), handing it the timer, so that
+    ''' the tick can answer the dialogs and message boxes that the action shows.
+    ''' </summary>
+    Public Sub WhileTicking(ByVal action As Action, ByVal Interval As Integer, ByVal tick As Action(Of Timer))
+        Dim tmr As New Timer With {.Interval = Interval}
+        AddHandler tmr.Tick, Sub() tick(tmr)
         tmr.Start()
         Try
             action()
         Finally
-            tmr.Stop()
             tmr.Dispose()
         End Try
     End Sub
