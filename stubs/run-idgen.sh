@@ -3,8 +3,8 @@
 # from idGen.sql on the first start, and the PDF printer queue.
 set -e
 cd "$(dirname "$0")/.."
-OUT=002_idGen/src/bin/Debug/net48
-[ -f $OUT/idGen.exe ] || dotnet build 002_idGen/src
-[ -f $OUT/idGen.db ] || sqlite3 $OUT/idGen.db < 002_idGen/src/idGen.sql
+OUT=idGen/src/bin/Debug/net48
+[ -f $OUT/idGen.exe ] || dotnet build idGen/src
+[ -f $OUT/idGen.db ] || sqlite3 $OUT/idGen.db < idGen/src/idGen.sql
 sh stubs/printer.sh
 MONO_IOMAP=all exec mono $OUT/idGen.exe
