@@ -20,7 +20,7 @@ Public Class MemberTypeTests
         Assert.Equal(2, frm.Grid.Row)
         ' Down reaches the form first (KeyPreview), which moves the focus to the grid.
         CallPrivate(frm, "frmMemberType_KeyDown", frm, New KeyEventArgs(Keys.Down))
-        CallPrivate(frm, "txtDesignation_KeyDown", frm.txtMemberType, New KeyEventArgs(Keys.Down))
+        CallPrivate(frm, "txtMemberType_KeyDown", frm.txtMemberType, New KeyEventArgs(Keys.Down))
         Assert.Equal(3, frm.Grid.Row)
         ' The key 1 picks the row; Enter and the letters do not.
         For Each intKey In {13, Asc("s")}

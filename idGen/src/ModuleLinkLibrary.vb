@@ -65,10 +65,10 @@ Module ModuleLinkLibrary
     ''' form that gets it only in its Load loads twice and leaves a window that fails once it closes.
     ''' </summary>
     Public Sub ShowUserCreationForm(ByVal Operation As Byte)
-        Dim frmUserCreateionObject As Object = New frmUserCreation()
-        frmUserCreateionObject.byteOperation = Operation
-        frmUserCreateionObject.MdiParent = MDIParent1
-        frmUserCreateionObject.Show()
+        Dim frmUserCreationObject As Object = New frmUserCreation()
+        frmUserCreationObject.byteOperation = Operation
+        frmUserCreationObject.MdiParent = MDIParent1
+        frmUserCreationObject.Show()
 
     End Sub
     Public Sub ShowCardSettingForm(ByVal Operation As Byte)

@@ -76,7 +76,7 @@ Public Class frmClearDatabasePanel
         ' Both deletions can run in one click, members first. Each has its own confirmation and
         ' transaction, so a failed card deletion does not restore deleted members.
         If chkDeleteMembers.Checked = True Then
-            DeleteMambers()
+            DeleteMembers()
         End If
 
 
@@ -91,7 +91,7 @@ Public Class frmClearDatabasePanel
         ExitPoint()
     End Sub
 
-    Private Sub DeleteMambers()
+    Private Sub DeleteMembers()
         Dim aCon
         aCon = New OleDb.OleDbConnection
         aCon.ConnectionString = ConString

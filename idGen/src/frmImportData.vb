@@ -11,7 +11,7 @@ Public Class frmImportData
     Dim NumOfPhoto As Integer
     Dim NumOfRec As Integer
 
-    Private Sub frmEnrollmentNoFeeding_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmImportData_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim oCn As New OleDbConnection
         Dim oCm As OleDbCommand
         Dim oRsReader As OleDbDataReader
@@ -42,7 +42,7 @@ Public Class frmImportData
         oCn.Close()
     End Sub
 
-    Private Sub frmEnrollmentNoFeeding_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+    Private Sub frmImportData_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
         Select Case KeyAscii
             Case 13S

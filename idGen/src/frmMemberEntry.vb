@@ -63,17 +63,17 @@ Public Class frmMemberEntry
 		Con.open()
 
 		Dim Comm As OleDb.OleDbCommand
-        Dim StudentID As Long
+        Dim LastMemberID As Long
 		Comm = New OleDb.OleDbCommand("Select Max(MemberID) From tblMembers Where MemberType=?", Con)
         Comm.Parameters.Add(New OleDb.OleDbParameter("@MemberType", Trim(MemberType)))
         ' Max over no rows returns DBNull, whose ToString is an empty string.
         If Comm.ExecuteScalar.ToString = "" Then
-            StudentID = 0
-        Else : StudentID = Comm.ExecuteScalar()
+            LastMemberID = 0
+        Else : LastMemberID = Comm.ExecuteScalar()
         End If
 
 
-        Dim Result As Long = StudentID + 1
+        Dim Result As Long = LastMemberID + 1
         Comm = Nothing
 		Con.Close()
         Return (Result)
@@ -363,7 +363,7 @@ Public Class frmMemberEntry
         Comm.Parameters.Add(New OleDb.OleDbParameter("@cardID", Trim(strCardID)))
         Dim Reader As OleDb.OleDbDataReader
         Reader = Comm.ExecuteReader
-        Dim monTempFont As ViewLayoutSetting.ViewLayout
+        Dim FieldLayout As ViewLayoutSetting.ViewLayout
 
         ' The fields of the card chosen before go.
         For i = 0 To TotTxtBox - 1
@@ -379,7 +379,7 @@ Public Class frmMemberEntry
         ' Tab order continues after txtMemberID (TabIndex 3).
         Dim TxtTabIndex As Integer = 4
         While Reader.Read
-            monTempFont = New ViewLayoutSetting.ViewLayout(cmbCardID.Text, Reader.GetByte(0))
+            FieldLayout = New ViewLayoutSetting.ViewLayout(cmbCardID.Text, Reader.GetByte(0))
             lbl(i) = New Label
             lbl(i).Name = "lbl" & Trim(Reader.GetByte(0).ToString)
             lbl(i).Text = Trim(Reader.GetString(1))
@@ -393,7 +393,7 @@ Public Class frmMemberEntry
             txtBox(i).Name = "Txt" & Trim(Reader.GetByte(0).ToString)
             txtBox(i).Size = New Size(250, 20)
             txtBox(i).Location = New Point(px + 190, py)
-            txtBox(i).Font = monTempFont.fntFont
+            txtBox(i).Font = FieldLayout.fntFont
             txtBox(i).TabIndex = TxtTabIndex
             TxtTabIndex = TxtTabIndex + 1
             GroupBox1.Controls.Add(txtBox(i))
@@ -522,12 +522,12 @@ Public Class frmMemberEntry
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim k As Integer = 0
-        Dim ironman As String = ""
+        Dim strFields As String = ""
         While k < 3
-            ironman = ironman.Trim & "  " & txtBox(k).Name.Trim & "->" & txtBox(k).Text.Trim
+            strFields = strFields.Trim & "  " & txtBox(k).Name.Trim & "->" & txtBox(k).Text.Trim
             k = k + 1
         End While
-        MsgBox(ironman)
+        MsgBox(strFields)
     End Sub
 
 End Class

@@ -50,18 +50,18 @@ Public Class frmMemberType
         End If
     End Sub
 
-    Private Sub txtDesignation_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMemberType.TextChanged
+    Private Sub txtMemberType_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMemberType.TextChanged
         ' ByteOperation 5 turns off the grid search and row movement while typing.
         If ByteOperation <> 5 And Me.Visible Then
             MSHGridFind(Grid, txtMemberType.Text, 5)
         End If
     End Sub
-    Private Sub txtDesignation_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMemberType.KeyDown
+    Private Sub txtMemberType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMemberType.KeyDown
         If ByteOperation <> 5 And Me.Visible Then
             MoveUpDown(Grid, e.KeyCode)
         End If
     End Sub
-    Private Sub txtDesignation_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMemberType.LostFocus
+    Private Sub txtMemberType_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMemberType.LostFocus
         Dim objConMemberType As New OleDb.OleDbConnection
         Dim objCmdMemberType As OleDb.OleDbCommand
         'Assign connection string to connection object
@@ -253,7 +253,7 @@ Public Class frmMemberType
         End If
 
     End Sub
-    Private Sub PrintData(ByVal strDesignation As String)
+    Private Sub PrintData(ByVal strMemberType As String)
         Dim objCmdMemberType As OleDb.OleDbCommand
         Dim objDRMemberType As OleDb.OleDbDataReader
         Dim objConMemberType As Object
@@ -274,7 +274,7 @@ Public Class frmMemberType
                 lblOperation.Text = "Modify"
             End If
             objCmdMemberType = New OleDb.OleDbCommand("Select MemberType,IDPrefix From tblMemberType Where MemberType=?", objConMemberType)
-            objCmdMemberType.Parameters.Add(New OleDb.OleDbParameter("@MemberType", Trim(strDesignation)))
+            objCmdMemberType.Parameters.Add(New OleDb.OleDbParameter("@MemberType", Trim(strMemberType)))
             objDRMemberType = objCmdMemberType.ExecuteReader()
             If objDRMemberType.Read() Then
                 txtMemberType.Text = Trim(objDRMemberType.GetString(0))

@@ -107,7 +107,7 @@ Public Class frmViewLayoutSetting
         End If
     End Sub
 
-    Private Sub txtRotaion_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRotation.KeyPress
+    Private Sub txtRotation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtRotation.KeyPress
         Dim MyChar As Short
         MyChar = Asc(e.KeyChar)
         GetDigit(txtRotation.Text, MyChar, Mode.Unsignedint)
@@ -410,10 +410,10 @@ Public Class frmViewLayoutSetting
         Dim f As StringFormat
         Dim objFont As Font
         Dim drawingBrush As SolidBrush
-        Dim i As Graphics
+        Dim gr As Graphics
         Dim iWidth, iHeight, iX, iY As Integer
         f = New StringFormat
-        i = Me.picImage.CreateGraphics
+        gr = Me.picImage.CreateGraphics
         drawingBrush = New SolidBrush(Color.FromArgb(255, txtSample.ForeColor.R, txtSample.ForeColor.G, txtSample.ForeColor.B))
         If Trim(Trim(cmbAlignment.Text)) = "Left" Then
             f.Alignment = StringAlignment.Near
@@ -425,12 +425,12 @@ Public Class frmViewLayoutSetting
         ' RotateTransform turns the whole coordinate system about the top-left of picImage. That
         ' is why text positions go through getX_Coordinate and getY_Coordinate along with the
         ' angle. Val returns 0 for blank text.
-        i.RotateTransform(Val(txtRotation.Text))
+        gr.RotateTransform(Val(txtRotation.Text))
         If Trim(cmbFieldSeqNo.Text) = "Bar Code" Then
             ' The "*" around the text are the Code 39 start and stop characters this bar code font
             ' needs. The size is taken as pixels here.
             objFont = New Font("Free 3 of 9 Extended", txtSample.Font.Size, FontStyle.Regular, GraphicsUnit.Pixel)
-            i.DrawString("*" & Trim(txtSample.Text) & "*", objFont, drawingBrush, _
+            gr.DrawString("*" & Trim(txtSample.Text) & "*", objFont, drawingBrush, _
                       New RectangleF(getX_Coordinate(Val(txtRotation.Text), Val(txtLeftPosition.Text), Val(txtTopPosition.Text)), _
                                      getY_Coordinate(Val(txtRotation.Text), Val(txtLeftPosition.Text), _
                                                      Val(txtTopPosition.Text)), Val(txtWidth.Text), _
@@ -443,16 +443,16 @@ Public Class frmViewLayoutSetting
             iY = Val(txtTopPosition.Text)
             iWidth = Val(txtWidth.Text)
             iHeight = Val(txtHeight.Text)
-            i.DrawImage(PictureBox1.Image, iX, iY, iWidth, iHeight)
+            gr.DrawImage(PictureBox1.Image, iX, iY, iWidth, iHeight)
         Else
-            i.DrawString(Trim(txtSample.Text), txtSample.Font, drawingBrush, _
+            gr.DrawString(Trim(txtSample.Text), txtSample.Font, drawingBrush, _
                       New RectangleF(getX_Coordinate(Val(txtRotation.Text), Val(txtLeftPosition.Text), Val(txtTopPosition.Text)), _
                                      getY_Coordinate(Val(txtRotation.Text), Val(txtLeftPosition.Text), _
                                                      Val(txtTopPosition.Text)), Val(txtWidth.Text), _
                                                      Val(txtHeight.Text)), f)
 
         End If
-        i.Dispose()
+        gr.Dispose()
         drawingBrush.Dispose()
         f.Dispose()
 
