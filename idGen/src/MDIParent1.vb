@@ -7,10 +7,8 @@ Public Class MDIParent1
     Dim CrDate As Date
 
     Private Sub MDIParent1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim mConnection As Boolean
-        mConnection = OpenConnection()
         ' End stops the process at once, so no other query in this Load runs without a connection.
-        If mConnection = False Then
+        If OpenConnection() = False Then
             MsgBox("Database Server Connection Error...", MsgBoxStyle.Critical)
             End
         End If

@@ -20,8 +20,6 @@ Module ViewLayoutSetting
             Dim cmdDBCommand As System.Data.OleDb.OleDbCommand
             Dim dtrDBDataReader As System.Data.OleDb.OleDbDataReader
             Dim dbcConnection As Object = New OleDb.OleDbConnection
-            Dim colColor As Drawing.Color
-            Dim fntFont As Drawing.Font
             Dim strFontName As String
             Dim sngFontSize As Single
             Dim strIsBold As String
@@ -52,9 +50,9 @@ Module ViewLayoutSetting
                 Me.Height = dtrDBDataReader.GetInt16(3)
                 ' Only "Left" and "Right" match, and the match is case-sensitive; any other text,
                 ' including blank, centres the field.
-                If Trim(Trim(dtrDBDataReader.GetString(4))) = "Left" Then
+                If Trim(dtrDBDataReader.GetString(4)) = "Left" Then
                     Me.Alignment.Alignment = Drawing.StringAlignment.Near
-                ElseIf Trim(Trim(dtrDBDataReader.GetString(4))) = "Right" Then
+                ElseIf Trim(dtrDBDataReader.GetString(4)) = "Right" Then
                     Me.Alignment.Alignment = Drawing.StringAlignment.Far
                 Else
                     Me.Alignment.Alignment = Drawing.StringAlignment.Center
@@ -69,8 +67,7 @@ Module ViewLayoutSetting
 
                 ' FColor has alpha 0, so it is fully transparent. FBrush has the same RGB at alpha
                 ' 255; for example R=200, G=0, B=0 gives an opaque red brush.
-                colColor = Drawing.Color.FromArgb(0, intRed, intGreen, intBlue)
-                Me.FColor = colColor
+                Me.FColor = Drawing.Color.FromArgb(0, intRed, intGreen, intBlue)
                 Me.FBrush = New Drawing.SolidBrush(Drawing.Color.FromArgb(255, intRed, intGreen, intBlue))
 
                 strFontName = Trim(dtrDBDataReader.GetString(5))
@@ -98,7 +95,6 @@ Module ViewLayoutSetting
                 Else
                     fntFont = New Drawing.Font(strFontName, sngFontSize, Drawing.FontStyle.Regular)
                 End If
-                Me.fntFont = fntFont
             Else
                 Me.ViewName = ""
                 Me.FieldSeqNo = 0

@@ -335,10 +335,8 @@ Public Class frmCardSetting
     End Sub
 
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
-        Dim Ret As Byte
-        Ret = SaveFileDialog1.ShowDialog()
-        ' 1 is DialogResult.OK. Cancel writes nothing.
-        If Ret = 1 Then
+        ' Cancel writes nothing.
+        If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
                 Dim Img As Bitmap
                 Dim g As Graphics

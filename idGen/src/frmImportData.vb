@@ -43,7 +43,7 @@ Public Class frmImportData
     End Sub
 
     Private Sub frmImportData_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        Dim KeyAscii As Short = CShort(Asc(e.KeyChar))
+        Dim KeyAscii As Short = Asc(e.KeyChar)
         Select Case KeyAscii
             Case 13S
                 ' KeyPreview is on, so Enter moves focus like Tab and Esc closes the form from any

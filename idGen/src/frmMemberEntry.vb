@@ -73,10 +73,9 @@ Public Class frmMemberEntry
         End If
 
 
-        Dim Result As Long = LastMemberID + 1
         Comm = Nothing
 		Con.Close()
-        Return (Result)
+        Return LastMemberID + 1
 
     End Function
 
@@ -103,7 +102,7 @@ Public Class frmMemberEntry
 		KEY_CODE = e.KeyCode
 		' Dividing KeyData by &H10000 moves the modifier bits down. Shift gives 1, Ctrl gives 2
 		' (&H20000 \ &H10000) and Alt gives 4, so 2 means Ctrl alone.
-		SHIFT_CODE = CShort(e.KeyData \ &H10000)
+		SHIFT_CODE = e.KeyData \ &H10000
 		If KEY_CODE = System.Windows.Forms.Keys.S And SHIFT_CODE = 2 Then
 			SaveData()
 		ElseIf KEY_CODE = System.Windows.Forms.Keys.D And SHIFT_CODE = 2 And ByteOperation <> 1 Then
@@ -472,9 +471,7 @@ Public Class frmMemberEntry
     End Sub
 
     Private Sub cmdPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrint.Click
-		Dim ReturnVal As Byte = SaveFileDialog1.ShowDialog()
-		' DialogResult.OK is 1, so any other result skips the export.
-		If ReturnVal = 1 Then
+		If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Try
                 Dim MyImage As New Bitmap(picImage.Image.Width, picImage.Image.Height)
                 Dim MyGraphics As Graphics = Graphics.FromImage(MyImage)
@@ -509,7 +506,7 @@ Public Class frmMemberEntry
 		' box's error image.
 		If Reader.Read Then
 			Try
-                picImage.Image = GetImageFromRawdata(CType(Reader("Picture"), Byte()))
+                picImage.Image = GetImageFromRawdata(Reader("Picture"))
 			Catch Ex As Exception
 				picImage.Image = picImage.ErrorImage
 			End Try

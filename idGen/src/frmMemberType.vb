@@ -80,8 +80,7 @@ Public Class frmMemberType
         objConMemberType.Close()
     End Sub
     Private Sub Grid_KeyPressEvent(ByVal sender As System.Object, ByVal e As AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent) Handles Grid.KeyPressEvent
-        Dim intKeyAscii As Short = e.keyAscii
-        Select Case intKeyAscii
+        Select Case e.keyAscii
             Case vbKey1
                 ByteOperation = 2
                 ' Column 5 holds the member type, the same column that FillGrid fills and
@@ -153,7 +152,6 @@ Public Class frmMemberType
     Private Sub SaveData()
         Dim objConMemberType = New OleDb.OleDbConnection
         Dim objCmdMemberType As OleDb.OleDbCommand
-        Dim strSQL As String
         Dim objTrnMemberType As OleDb.OleDbTransaction
         ' Each operation is checked against its own permission flag. Only "Y" allows it.
         If Perm.AddNew <> "Y" And ByteOperation = 1 Then

@@ -415,9 +415,9 @@ Public Class frmViewLayoutSetting
         f = New StringFormat
         gr = Me.picImage.CreateGraphics
         drawingBrush = New SolidBrush(Color.FromArgb(255, txtSample.ForeColor.R, txtSample.ForeColor.G, txtSample.ForeColor.B))
-        If Trim(Trim(cmbAlignment.Text)) = "Left" Then
+        If Trim(cmbAlignment.Text) = "Left" Then
             f.Alignment = StringAlignment.Near
-        ElseIf Trim(Trim(cmbAlignment.Text)) = "Right" Then
+        ElseIf Trim(cmbAlignment.Text) = "Right" Then
             f.Alignment = StringAlignment.Far
         Else
             f.Alignment = StringAlignment.Center

@@ -50,10 +50,8 @@ Module idGenLib
         conMember.open()
         Dim cmdSelect As New OleDbCommand("Select IDPrefix From tblMemberType Where MemberType=?", conMember)
         cmdSelect.Parameters.Add(New OleDbParameter("@MemberType", Trim(MemberType)))
-        Dim strTemp As String
         Try
-            strTemp = cmdSelect.ExecuteScalar()
-            GetIDPrefix = strTemp
+            GetIDPrefix = cmdSelect.ExecuteScalar()
         Catch ex As Exception
             GetIDPrefix = ""
         End Try
