@@ -5,7 +5,7 @@ Public Class CardSettingTests
         MainWindow()
         Dim strDir As String = Folder()
         Dim strBG As String = MakeImage(strDir & "/bg.png", Color.Red)
-        idGen.ShowCardSettingForm(1)
+        idGen.ShowCardSettingForm(idGen.GC__ADDNEW)
         Dim frm = Opened(Of idGen.frmCardSetting)()
         frm.cmbCardID.Focus()
         frm.cmbCardID.Text = "STAFF"
@@ -44,7 +44,7 @@ Public Class CardSettingTests
         Execute("Insert Into tblCardSetting Values ('STAFF',300,200,0,0,1,1)")
         Execute("Insert Into P_VeiwLayoutSetting (CardID,FieldSeqNo,FieldName) Values ('STAFF',1,'Name')")
         MainWindow()
-        idGen.ShowCardSettingForm(1)
+        idGen.ShowCardSettingForm(idGen.GC__ADDNEW)
         Dim frm = Opened(Of idGen.frmCardSetting)()
         Press(frm, Keys.Control Or Keys.S)
         Assert.Equal("Card ID Should Not be Blank", Shown.Last())
@@ -60,7 +60,7 @@ Public Class CardSettingTests
         ' So it does after a delete refused for want of the right.
         idGen.ModuleLinkLibrary.G__CURRENT_UID = "CLERK"
         Execute("Insert Into tblUserRights Values ('CLERK',101,'Y','Y','N','Y','Y')")
-        idGen.ShowCardSettingForm(1)
+        idGen.ShowCardSettingForm(idGen.GC__ADDNEW)
         frm = Opened(Of idGen.frmCardSetting)()
         frm.cmbCardID.SelectedItem = "STAFF"
         frm.txtWidth.Focus()

@@ -57,7 +57,7 @@ Public Class LoginTests
         Assert.True(frm.Visible)
         Assert.Equal("", frm.txtPassword.Text)
         Assert.Equal("", idGen.ModuleLinkLibrary.G__CURRENT_UID)
-        CallPrivate(frm, "frmLogin_KeyPress", frm, New KeyPressEventArgs(ChrW(27)))
+        CallPrivate(frm, "frmLogin_KeyPress", frm, New KeyPressEventArgs(ChrW(Keys.Escape)))
         Assert.Equal("Cancel", idGen.ModuleLinkLibrary.USEANDTHROW)
         Assert.True(frm.IsDisposed)
     End Sub

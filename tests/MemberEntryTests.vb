@@ -22,7 +22,7 @@ Public Class MemberEntryTests
         Dim strDir As String = Folder()
         Dim strPhoto As String = MakeImage(strDir & "/photo.png", Color.Blue)
         MainWindow()
-        idGen.ShowMemberEntryForm(1)
+        idGen.ShowMemberEntryForm(idGen.GC__ADDNEW)
         Dim frm = Opened(Of idGen.frmMemberEntry)()
         frm.cmbCardID.SelectedItem = "STAFF"
         Assert.Equal({"Name", "Class"}, frm.GroupBox1.Controls.OfType(Of Label).Where(Function(l) l.Name.StartsWith("lbl")).Select(Function(l) l.Text))
@@ -64,7 +64,7 @@ Public Class MemberEntryTests
         Card("GUEST", 3, "Address")
         Execute("Insert Into tblMemberType Values ('TEACHER','E')")
         MainWindow()
-        idGen.ShowMemberEntryForm(1)
+        idGen.ShowMemberEntryForm(idGen.GC__ADDNEW)
         Dim frm = Opened(Of idGen.frmMemberEntry)()
         Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal("Card ID Should Not be Blank", Shown.Last())

@@ -3,7 +3,7 @@ Public Class MemberTypeTests
     Public Sub TypeIsSavedListedFoundPickedAndModified()
         NewDatabase()
         MainWindow()
-        idGen.ShowMemberTypeForm(1)
+        idGen.ShowMemberTypeForm(idGen.GC__ADDNEW)
         Dim frm = Opened(Of idGen.frmMemberType)()
         frm.txtMemberType.Focus()
         frm.txtMemberType.Text = "STAFF"
@@ -42,7 +42,7 @@ Public Class MemberTypeTests
         Execute("Insert Into tblMemberType Values ('STAFF','S'),('GUEST','G')")
         Execute("Insert Into tblMembers (MemberType,MemberID) Values ('STAFF',1)")
         MainWindow()
-        idGen.ShowMemberTypeForm(1)
+        idGen.ShowMemberTypeForm(idGen.GC__ADDNEW)
         Dim frm = Opened(Of idGen.frmMemberType)()
         frm.txtMemberType.Focus()
         frm.txtMemberType.Text = "STAFF"

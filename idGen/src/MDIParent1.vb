@@ -70,7 +70,7 @@ Public Class MDIParent1
     End Sub
 
     Public Sub ExitPointFromSoftware()
-        ShowQuit(4)
+        ShowQuit(GC__QUIT)
         ' ShowQuit sets MYQUIT; 0 means the user chose to stay.
         If MYQUIT = 0 Then Exit Sub
         Me.Close()
@@ -101,10 +101,10 @@ Public Class MDIParent1
         ExitPointFromSoftware()
     End Sub
     Private Sub cmdUsers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUsers.Click
-        ShowUserCreationForm(1)
+        ShowUserCreationForm(GC__ADDNEW)
     End Sub
     Private Sub cmdCardSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCardSetting.Click
-        ShowCardSettingForm(1)
+        ShowCardSettingForm(GC__ADDNEW)
     End Sub
     ' Each child gets its MDI parent before Show (see ShowUserCreationForm).
     Private Sub cmdLayoutSetting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLayoutSetting.Click
@@ -112,7 +112,7 @@ Public Class MDIParent1
         frmViewLayoutSetting.Show()
     End Sub
     Private Sub cmdMemberEntry_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMemberEntry.Click
-        ShowMemberEntryForm(1)
+        ShowMemberEntryForm(GC__ADDNEW)
     End Sub
     Private Sub cmdPrintCard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPrintCard.Click
         frmPrintCard.MdiParent = Me
@@ -123,7 +123,7 @@ Public Class MDIParent1
         frmBackupSQLServer.Show()
     End Sub
     Private Sub cmdMemberType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdMemberType.Click
-        ShowMemberTypeForm(1)
+        ShowMemberTypeForm(GC__ADDNEW)
     End Sub
     Private Sub cmdImpData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImpData.Click
         frmImportData.MdiParent = Me

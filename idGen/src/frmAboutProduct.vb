@@ -11,7 +11,7 @@ Public Class frmAboutProduct
     End Sub
 
     Private Sub frmAboutProduct_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If Asc(e.KeyChar) = 27 Then
+        If Asc(e.KeyChar) = Keys.Escape Then
             ExitPoint()
         End If
     End Sub

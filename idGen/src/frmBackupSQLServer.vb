@@ -7,7 +7,7 @@ Public Class frmBackupSQLServer
     End Sub
 
     Private Sub frmBackupSQLServer_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If Asc(e.KeyChar) = 27 Then
+        If Asc(e.KeyChar) = Keys.Escape Then
             ExitPoint()
         End If
     End Sub

@@ -1,8 +1,8 @@
 Imports System.Data.OleDb
 Public Class frmCardSetting
     ''' <summary>
-    ''' Mode of the form: 1 is New, 2 is Modify, 3 is Delete. SaveData branches on it and PrintData
-    ''' sets it from whether the card ID exists.
+    ''' Mode of the form: GC__ADDNEW, GC__MODIFY or GC__DELETE. SaveData branches on it and
+    ''' PrintData sets it from whether the card ID exists.
     ''' </summary>
     Public ByteOperation As Byte
     Private Perm As New PermissionOnCCC(101)
@@ -22,7 +22,7 @@ Public Class frmCardSetting
             cmbCardID.Items.Add(objDR.GetString(0))
         Loop
 
-        If Me.ByteOperation = 1 Then
+        If Me.ByteOperation = GC__ADDNEW Then
             lblOperation.Text = "New"
         End If
         objConn.Close()
@@ -30,13 +30,13 @@ Public Class frmCardSetting
 #Region "Common"
 
     ''' <summary>
-    ''' KeyPreview is on, so these keys arrive here before the focused control. 27 is Escape and
-    ''' closes the form. Enter is turned into Tab so it moves to the next field.
+    ''' KeyPreview is on, so these keys arrive here before the focused control. Escape closes the
+    ''' form. Enter is turned into Tab so it moves to the next field.
     ''' </summary>
     Private Sub frmCardSetting_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Dim RetKey As Short
         RetKey = Asc(e.KeyChar)
-        If RetKey = 27 Then
+        If RetKey = Keys.Escape Then
             ExitPoint()
         ElseIf RetKey = Keys.Enter Then
             SendKeys.Send("{TAB}")
@@ -58,9 +58,9 @@ Public Class frmCardSetting
         If mykeyCode = Keys.S And myShift = 2 Then
             '---> if Cntrl + S pressed then Save
             SaveData()
-        ElseIf mykeyCode = Keys.D And myShift = 2 And ByteOperation <> 1 Then
+        ElseIf mykeyCode = Keys.D And myShift = 2 And ByteOperation <> GC__ADDNEW Then
             '---> if Cntrl + D press Delete
-            Me.ByteOperation = 3
+            Me.ByteOperation = GC__DELETE
             SaveData()
         End If
 
@@ -72,7 +72,7 @@ Public Class frmCardSetting
     ''' where a reload would turn the delete back into Modify.
     ''' </summary>
     Private Sub cmbCardID_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCardID.LostFocus
-        If Me.ByteOperation <> 3 Then Call PrintData(cmbCardID.Text)
+        If Me.ByteOperation <> GC__DELETE Then Call PrintData(cmbCardID.Text)
     End Sub
 
     Private Sub cmbCardID_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCardID.SelectedValueChanged
@@ -141,15 +141,15 @@ Public Class frmCardSetting
     End Sub
     Private Sub SaveData()
         ' Permission is checked against the current mode before any connection is opened.
-        If Perm.AddNew <> "Y" And Me.ByteOperation = 1 Then
+        If Perm.AddNew <> "Y" And Me.ByteOperation = GC__ADDNEW Then
             MsgBox("You are not authorised to add new Card Setting.", MsgBoxStyle.Information)
             Exit Sub
-        ElseIf Perm.Modify <> "Y" And Me.ByteOperation = 2 Then
+        ElseIf Perm.Modify <> "Y" And Me.ByteOperation = GC__MODIFY Then
             MsgBox("You are not authorised to modify Card Setting.", MsgBoxStyle.Information)
             Exit Sub
-        ElseIf Perm.Delete <> "Y" And Me.ByteOperation = 3 Then
+        ElseIf Perm.Delete <> "Y" And Me.ByteOperation = GC__DELETE Then
             MsgBox("You are not authorised to delete Card Setting.", MsgBoxStyle.Information)
-            Me.ByteOperation = 2
+            Me.ByteOperation = GC__MODIFY
             Exit Sub
         End If
 
@@ -159,17 +159,17 @@ Public Class frmCardSetting
         If Trim(Me.cmbCardID.Text) = "" Then
             MsgBox("Card ID Should Not be Blank", MsgBoxStyle.Critical)
             Me.cmbCardID.Focus()
-            If Me.ByteOperation = 3 Then Me.ByteOperation = 2
+            If Me.ByteOperation = GC__DELETE Then Me.ByteOperation = GC__MODIFY
             objConn.Close()
             Exit Sub
         End If
 
-        If Me.ByteOperation = 3 Then
+        If Me.ByteOperation = GC__DELETE Then
             ' The condition is passed as raw text, so quotes are doubled. A card still used in
             ' layout settings cannot be deleted.
             If IsAnyRecord("P_VeiwLayoutSetting", "CardID='" & Replace(Trim(Me.cmbCardID.Text), "'", "''") & "'") = True Then
                 MsgBox("Deletion Ristricted...! There are some entry of this Card ID is available in Layout Setting.", MsgBoxStyle.Critical)
-                Me.ByteOperation = 2
+                Me.ByteOperation = GC__MODIFY
                 objConn.Close()
                 Exit Sub
             End If
@@ -181,7 +181,7 @@ Public Class frmCardSetting
             Dim objTrn As OleDbTransaction = objConn.BeginTransaction
             Try
 
-                If Me.ByteOperation = 1 Then
+                If Me.ByteOperation = GC__ADDNEW Then
                     Dim objCmd As New OleDbCommand("Insert Into tblCardSetting (CardID,Width,Height,GapHor,GapVer,NoOfCardHor,NoOfCardVer) " _
                                                    & "Values(?,?,?,?,?,?,?)", objConn)
                     ' OleDb binds parameters by position, not by name. The order must match the ?
@@ -197,7 +197,7 @@ Public Class frmCardSetting
                     objCmd.Transaction = objTrn
                     objCmd.ExecuteNonQuery()
 
-                ElseIf Me.ByteOperation = 2 Then
+                ElseIf Me.ByteOperation = GC__MODIFY Then
                     Dim objCmd As New OleDbCommand("Update tblCardSetting Set Width=?, Height=?, GapHor=?, GapVer=?, NoOfCardHor=?, NoOfCardVer=? Where CardID=?", objConn)
                     objCmd.Parameters.Add(New OleDbParameter("@Width", IIf(Trim(Me.txtWidth.Text) = "", 0, Val(Me.txtWidth.Text))))
                     objCmd.Parameters.Add(New OleDbParameter("@Height", IIf(Trim(Me.txtHeight.Text) = "", 0, Val(Me.txtHeight.Text))))
@@ -210,7 +210,7 @@ Public Class frmCardSetting
                     objCmd.Transaction = objTrn
                     objCmd.ExecuteNonQuery()
 
-                ElseIf Me.ByteOperation = 3 Then
+                ElseIf Me.ByteOperation = GC__DELETE Then
                     Dim objCmd As New OleDbCommand("Delete From tblCardSetting Where CardID=?", objConn)
                     objCmd.Parameters.Add(New OleDbParameter("@CardID", Trim(Me.cmbCardID.Text)))
                     objCmd.Transaction = objTrn
@@ -229,12 +229,12 @@ Public Class frmCardSetting
             End Try
             ' The form always reopens fresh in New mode, after success or failure alike.
             Me.Close()
-            ShowCardSettingForm(1)
+            ShowCardSettingForm(GC__ADDNEW)
 
-        ElseIf Me.ByteOperation = 3 Then
+        ElseIf Me.ByteOperation = GC__DELETE Then
             ' A declined delete returns the form to Modify, so the next Ctrl+S updates instead of
             ' deleting.
-            Me.ByteOperation = 2
+            Me.ByteOperation = GC__MODIFY
 
         End If
 
@@ -261,7 +261,7 @@ Public Class frmCardSetting
             Me.txtVertGap.Text = objDR.GetInt32(3)
             Me.txtNoofCardHor.Text = objDR.GetInt32(4)
             Me.txtNoofCardVert.Text = objDR.GetInt32(5)
-            Me.ByteOperation = 2
+            Me.ByteOperation = GC__MODIFY
             Me.lblOperation.Text = "Modify"
             ' The stored background is shown only for an existing card.
             Me.setImageInBox()
@@ -272,7 +272,7 @@ Public Class frmCardSetting
             Me.txtVertGap.Text = ""
             Me.txtNoofCardHor.Text = ""
             Me.txtNoofCardVert.Text = ""
-            Me.ByteOperation = 1
+            Me.ByteOperation = GC__ADDNEW
             Me.lblOperation.Text = "New"
         End If
         objCmd = Nothing

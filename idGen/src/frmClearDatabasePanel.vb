@@ -33,9 +33,9 @@ Public Class frmClearDatabasePanel
         Dim KeyAscii As Short = Asc(e.KeyChar)
         ' KeyPreview is set on the form, so Esc closes it and Enter moves to the next control even
         ' while a text box has focus.
-        If KeyAscii = 27 Then
+        If KeyAscii = Keys.Escape Then
             ExitPoint()
-        ElseIf KeyAscii = 13 Then
+        ElseIf KeyAscii = Keys.Enter Then
             SendKeys.Send("{TAB}")
         End If
         e.KeyChar = Chr(KeyAscii)
@@ -116,7 +116,7 @@ Public Class frmClearDatabasePanel
             Exit Sub
         End If
 
-        ShowQuit(3)
+        ShowQuit(GC__DELETE)
         If MYQUIT <> 1 Then aCon.Close()
         If MYQUIT = 1 Then
             Dim aTransaction As OleDb.OleDbTransaction
@@ -172,7 +172,7 @@ Public Class frmClearDatabasePanel
             Exit Sub
         End If
 
-        ShowQuit(3)
+        ShowQuit(GC__DELETE)
         If MYQUIT <> 1 Then aCon.Close()
         If MYQUIT = 1 Then
             Dim aTransaction As OleDb.OleDbTransaction

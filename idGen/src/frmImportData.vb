@@ -45,11 +45,11 @@ Public Class frmImportData
     Private Sub frmImportData_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim KeyAscii As Short = Asc(e.KeyChar)
         Select Case KeyAscii
-            Case 13S
+            Case Keys.Enter
                 ' KeyPreview is on, so Enter moves focus like Tab and Esc closes the form from any
                 ' control.
                 SendKeys.Send("{TAB}")
-            Case 27S
+            Case Keys.Escape
                 ExitPoint()
         End Select
         e.KeyChar = Chr(KeyAscii)
@@ -271,7 +271,7 @@ Public Class frmImportData
             Exit Sub
         End If
 
-        ShowQuit(1)
+        ShowQuit(GC__ADDNEW)
         ' Each early exit closes the connection opened above before returning.
         If MYQUIT <> 1 Then
             oCn.Close()

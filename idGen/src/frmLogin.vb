@@ -4,7 +4,7 @@ Public Class frmLogin
     ''' Esc cancels the login. KeyPreview is on, so the form sees it first.
     ''' </summary>
     Private Sub frmLogin_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If Asc(e.KeyChar) = 27 Then
+        If Asc(e.KeyChar) = Keys.Escape Then
             ExitPoint()
         End If
     End Sub

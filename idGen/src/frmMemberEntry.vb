@@ -1,7 +1,7 @@
 Public Class frmMemberEntry
     ''' <summary>
-    ''' 1 = New (insert), 2 = Modify (update), 3 = Delete. PrintMemberData switches between 1 and 2
-    ''' depending on whether the record exists; Ctrl+D sets 3.
+    ''' GC__ADDNEW (insert), GC__MODIFY (update) or GC__DELETE. PrintMemberData switches between
+    ''' the first two depending on whether the record exists; Ctrl+D sets GC__DELETE.
     ''' </summary>
     Public ByteOperation As Byte
     Private Perm As New DatabaseLibrary.PermissionOnCCC(104)
@@ -48,7 +48,7 @@ Public Class frmMemberEntry
         Comm = Nothing
         Reader = Nothing
 
-        If ByteOperation = 1 Then lblOperation.Text = "New"
+        If ByteOperation = GC__ADDNEW Then lblOperation.Text = "New"
 
 		Con.Close()
     End Sub
@@ -84,9 +84,9 @@ Public Class frmMemberEntry
 		' Esc closes the form. Enter is turned into Tab to move to the next field. This relies on
 		' KeyPreview being True, so the form sees keys before the focused control.
 		Key = Asc(e.KeyChar)
-		If Key = 27 Then
+		If Key = Keys.Escape Then
 			ExitPoint()
-		ElseIf Key = 13 Then
+		ElseIf Key = Keys.Enter Then
 			SendKeys.Send("{TAB}")
 		End If
 		e.KeyChar = Chr(Key)
@@ -105,8 +105,8 @@ Public Class frmMemberEntry
 		SHIFT_CODE = e.KeyData \ &H10000
 		If KEY_CODE = System.Windows.Forms.Keys.S And SHIFT_CODE = 2 Then
 			SaveData()
-		ElseIf KEY_CODE = System.Windows.Forms.Keys.D And SHIFT_CODE = 2 And ByteOperation <> 1 Then
-			ByteOperation = 3
+		ElseIf KEY_CODE = System.Windows.Forms.Keys.D And SHIFT_CODE = 2 And ByteOperation <> GC__ADDNEW Then
+			ByteOperation = GC__DELETE
 			SaveData()
 		End If
 	End Sub
@@ -151,17 +151,17 @@ Public Class frmMemberEntry
         Dim SQLStr As String = ""
 
 
-        If Perm.AddNew <> "Y" And ByteOperation = 1 Then            ' To check  for new record permission
+        If Perm.AddNew <> "Y" And ByteOperation = GC__ADDNEW Then            ' To check  for new record permission
             MsgBox("You are not authorised to add new member.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
             Exit Sub
         End If
 
-        If Perm.Modify <> "Y" And ByteOperation = 2 Then            ' To check for update record permission
+        If Perm.Modify <> "Y" And ByteOperation = GC__MODIFY Then            ' To check for update record permission
             MsgBox("You are not authorised to modify member.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
             Exit Sub
         End If
 
-        If Perm.Delete <> "Y" And ByteOperation = 3 Then            ' To check for delete record permission
+        If Perm.Delete <> "Y" And ByteOperation = GC__DELETE Then            ' To check for delete record permission
             MsgBox("You are not authorised to delete member.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
             Exit Sub
         End If
@@ -196,7 +196,7 @@ Public Class frmMemberEntry
         If MYQUIT = 1 Then
             Dim Trans As OleDb.OleDbTransaction = Con.BeginTransaction()
             Try
-                If ByteOperation = 1 Then           ' Insert Operation
+                If ByteOperation = GC__ADDNEW Then           ' Insert Operation
                     SQLStr = "Insert Into tblMembers (MemberType,MemberID"
                     ' Each text box is named "Txt" followed by its FieldSeqNo, so Substring(3)
                     ' gives the number. For example, Txt12 maps to column Fld12.
@@ -220,7 +220,7 @@ Public Class frmMemberEntry
                     Comm.Transaction = Trans
                     Comm.ExecuteNonQuery()
 
-                ElseIf ByteOperation = 2 Then           ' Modify Operation    
+                ElseIf ByteOperation = GC__MODIFY Then           ' Modify Operation    
                     SQLStr = "Update tblMembers Set MemberType=?"
                     For i = 0 To TotTxtBox - 1
                         SQLStr &= ", Fld" & Trim(txtBox(i).Name.Substring(3)) & "=?"
@@ -239,7 +239,7 @@ Public Class frmMemberEntry
 					Comm.Transaction = Trans
 					Comm.ExecuteNonQuery()
 
-                ElseIf ByteOperation = 3 Then           ' Delete Operation    
+                ElseIf ByteOperation = GC__DELETE Then           ' Delete Operation    
                     Comm = New OleDb.OleDbCommand("Delete From tblMembers Where MemberType=? And MemberID=?", Con)
                     Comm.Parameters.Add(New OleDb.OleDbParameter("@MemberType", Trim(cmbMemberType.Text)))
                     Comm.Parameters.Add(New OleDb.OleDbParameter("@MemberID", Long.Parse(txtMemberID.Text)))
@@ -261,7 +261,7 @@ Public Class frmMemberEntry
                 ' The photo is written after the member row is committed, on its own connection
                 ' and transaction. A failed photo save therefore does not undo the member row. A
                 ' deleted member gets no photo.
-                If ByteOperation <> 3 Then SaveImg()
+                If ByteOperation <> GC__DELETE Then SaveImg()
 
             Catch Ex As Exception
                 MsgBox(Ex.Message)
@@ -272,10 +272,10 @@ Public Class frmMemberEntry
             ' Runs after both success and failure: the fields are cleared and the next ID is
             ' proposed.
             setBlank()
-        ElseIf ByteOperation = 3 Then
+        ElseIf ByteOperation = GC__DELETE Then
             ' If a delete is declined, the form returns to Modify, since the record is still
             ' loaded.
-            ByteOperation = 2
+            ByteOperation = GC__MODIFY
 			Exit Sub
 		End If
     End Sub
@@ -316,13 +316,13 @@ Public Class frmMemberEntry
 				' Column 0 of the select is MemberID, so field i is in column i + 1.
 				txtBox(i).Text = Reader.GetString(i + 1)
 			Next
-			ByteOperation = 2
+			ByteOperation = GC__MODIFY
             lblOperation.Text = "Modify"
         Else
             For i = 0 To TotTxtBox - 1
                 txtBox(i).Text = ""
             Next
-            ByteOperation = 1
+            ByteOperation = GC__ADDNEW
             lblOperation.Text = "New"
         End If
         Reader = Nothing
@@ -341,7 +341,7 @@ Public Class frmMemberEntry
             txtBox(i).Text = ""
             i = i + 1
         End While
-        ByteOperation = 1
+        ByteOperation = GC__ADDNEW
         lblOperation.Text = "New"
         ' The photo file chosen for the member saved is not saved again for the next.
         picImage.ImageLocation = Nothing

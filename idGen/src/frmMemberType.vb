@@ -5,7 +5,7 @@ Public Class frmMemberType
     Private Sub frmMemberType_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Me.MdiParent = MDIParent1
         'Router Operation according to Operation variable
-        If ByteOperation = 1 Then
+        If ByteOperation = GC__ADDNEW Then
             lblOperation.Text = "New"
         End If
         'Calls the Grid FillGrid() Function
@@ -13,11 +13,11 @@ Public Class frmMemberType
     End Sub
     Private Sub frmMemberType_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         Dim intKeyAscii As Short = Asc(e.KeyChar)
-        If intKeyAscii = 27 Then
+        If intKeyAscii = Keys.Escape Then
             ExitPoint()
         Else
             'Simulate tab for returns
-            If intKeyAscii = 13 And Me.ActiveControl.Name <> txtIDPrefix.Name Then
+            If intKeyAscii = Keys.Enter And Me.ActiveControl.Name <> txtIDPrefix.Name Then
                 System.Windows.Forms.SendKeys.Send("{TAB}")
             End If
         End If
@@ -33,8 +33,8 @@ Public Class frmMemberType
         ' Shift, 2 for Control, 4 for Alt. Ctrl+S is &H20053, which gives 2.
         Dim shtShift As Short = e.KeyData \ &H10000
 
-        ' Key code 40 is Down arrow. It moves focus to the grid at column 0.
-        If shtKeyCode = 40 Then
+        ' Down arrow moves focus to the grid at column 0.
+        If shtKeyCode = Keys.Down Then
             Grid.Col = 0
             Grid.Focus()
         End If
@@ -43,21 +43,21 @@ Public Class frmMemberType
         ElseIf shtKeyCode = vbKeyD And shtShift = 2 Then
             ' Delete is only offered once a record has been loaded. In New mode there is nothing
             ' to remove.
-            If ByteOperation <> 1 Then
-                ByteOperation = 3
+            If ByteOperation <> GC__ADDNEW Then
+                ByteOperation = GC__DELETE
                 SaveData()
             End If
         End If
     End Sub
 
     Private Sub txtMemberType_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMemberType.TextChanged
-        ' ByteOperation 5 turns off the grid search and row movement while typing.
-        If ByteOperation <> 5 And Me.Visible Then
+        ' GC__DISPLAY turns off the grid search and row movement while typing.
+        If ByteOperation <> GC__DISPLAY And Me.Visible Then
             MSHGridFind(Grid, txtMemberType.Text, 5)
         End If
     End Sub
     Private Sub txtMemberType_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtMemberType.KeyDown
-        If ByteOperation <> 5 And Me.Visible Then
+        If ByteOperation <> GC__DISPLAY And Me.Visible Then
             MoveUpDown(Grid, e.KeyCode)
         End If
     End Sub
@@ -74,7 +74,7 @@ Public Class frmMemberType
         ' as a match.
         If Trim(objCmdMemberType.ExecuteScalar()) = Trim(txtMemberType.Text) And Trim(txtMemberType.Text) <> "" Then
             ' A typed type that already exists switches the form to Modify and loads that record.
-            ByteOperation = 2
+            ByteOperation = GC__MODIFY
             PrintData(Trim(txtMemberType.Text))
         End If
         objConMemberType.Close()
@@ -82,7 +82,7 @@ Public Class frmMemberType
     Private Sub Grid_KeyPressEvent(ByVal sender As System.Object, ByVal e As AxMSFlexGridLib.DMSFlexGridEvents_KeyPressEvent) Handles Grid.KeyPressEvent
         Select Case e.keyAscii
             Case vbKey1
-                ByteOperation = 2
+                ByteOperation = GC__MODIFY
                 ' Column 5 holds the member type, the same column that FillGrid fills and
                 ' MSHGridFind searches.
                 PrintData(Grid.TextMatrix(Grid.Row, 5))
@@ -154,13 +154,13 @@ Public Class frmMemberType
         Dim objCmdMemberType As OleDb.OleDbCommand
         Dim objTrnMemberType As OleDb.OleDbTransaction
         ' Each operation is checked against its own permission flag. Only "Y" allows it.
-        If Perm.AddNew <> "Y" And ByteOperation = 1 Then
+        If Perm.AddNew <> "Y" And ByteOperation = GC__ADDNEW Then
             MsgBox("You are not authorised to add new Member Type.", MsgBoxStyle.Information)
             Exit Sub
-        ElseIf Perm.Modify <> "Y" And ByteOperation = 2 Then
+        ElseIf Perm.Modify <> "Y" And ByteOperation = GC__MODIFY Then
             MsgBox("You are not authorised to modify Member Type.", MsgBoxStyle.Information)
             Exit Sub
-        ElseIf Perm.Delete <> "Y" And ByteOperation = 3 Then
+        ElseIf Perm.Delete <> "Y" And ByteOperation = GC__DELETE Then
             MsgBox("You are not authorised to delete Member Type.", MsgBoxStyle.Information)
             Exit Sub
         End If
@@ -180,7 +180,7 @@ Public Class frmMemberType
         objCmdMemberType = New OleDb.OleDbCommand("Select MemberType From tblMemberType Where MemberType=?", objConMemberType)
         objCmdMemberType.Parameters.Add(New OleDb.OleDbParameter("@MemberType", Trim(txtMemberType.Text)))
         ' The duplicate check only applies to New. Modify and Delete expect the row to exist.
-        If Trim(objCmdMemberType.ExecuteScalar()) = Trim(txtMemberType.Text) And ByteOperation = 1 Then
+        If Trim(objCmdMemberType.ExecuteScalar()) = Trim(txtMemberType.Text) And ByteOperation = GC__ADDNEW Then
             MsgBox("Member Type Already Exists.", MsgBoxStyle.Critical)
             txtMemberType.Focus()
             objCmdMemberType = Nothing
@@ -189,10 +189,10 @@ Public Class frmMemberType
         End If
         objCmdMemberType = Nothing
         ' A member type that members still use cannot be deleted.
-        If ByteOperation = 3 Then
+        If ByteOperation = GC__DELETE Then
             If IsAnyRecord("tblMembers", "MemberType='" + Replace(Trim(txtMemberType.Text), "'", "''") + "'") = True Then
                 MsgBox("Deletion Ristricted...! There are some entry of this Member Type is exists in Member Entry.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
-                ByteOperation = 2
+                ByteOperation = GC__MODIFY
                 objConMemberType.Close()
                 Exit Sub
             End If
@@ -206,7 +206,7 @@ Public Class frmMemberType
             'Begin Transaction
             objTrnMemberType = objConMemberType.BeginTransaction
             Try
-                If ByteOperation = 1 Then
+                If ByteOperation = GC__ADDNEW Then
                     objCmdMemberType = New OleDb.OleDbCommand("Insert Into tblMemberType " & _
                                                     "(MemberType,IDPrefix)" & _
                                                     " Values(?,?)", objConMemberType)
@@ -214,7 +214,7 @@ Public Class frmMemberType
                     objCmdMemberType.Parameters.Add(New OleDb.OleDbParameter("@IDPrefix", Trim(txtIDPrefix.Text)))
                     objCmdMemberType.Transaction = objTrnMemberType
                     objCmdMemberType.ExecuteNonQuery()
-                ElseIf ByteOperation = 2 Then
+                ElseIf ByteOperation = GC__MODIFY Then
                     ' Rows are matched on MemberType, which PrintData disables so it can't be
                     ' edited once loaded.
                     objCmdMemberType = New OleDb.OleDbCommand("Update tblMemberType Set " & _
@@ -223,7 +223,7 @@ Public Class frmMemberType
                     objCmdMemberType.Parameters.Add(New OleDb.OleDbParameter("@MemberType", Trim(txtMemberType.Text)))
                     objCmdMemberType.Transaction = objTrnMemberType
                     objCmdMemberType.ExecuteNonQuery()
-                ElseIf ByteOperation = 3 Then
+                ElseIf ByteOperation = GC__DELETE Then
                     objCmdMemberType = New OleDb.OleDbCommand("Delete From tblMemberType " & _
                                                   "Where MemberType=?", objConMemberType)
                     objCmdMemberType.Parameters.Add(New OleDb.OleDbParameter("@MemberType", Trim(txtMemberType.Text)))
@@ -243,11 +243,11 @@ Public Class frmMemberType
             ' The form closes and reopens in New mode whether the commit worked or was rolled
             ' back, so the grid is reloaded.
             Me.Close()
-            ShowMemberTypeForm(1)
-        ElseIf ByteOperation = 3 Then
+            ShowMemberTypeForm(GC__ADDNEW)
+        ElseIf ByteOperation = GC__DELETE Then
             ' If the delete is not confirmed, fall back to Modify so that a later Ctrl+S updates
             ' instead of deleting.
-            ByteOperation = 2
+            ByteOperation = GC__MODIFY
         End If
 
     End Sub
@@ -267,8 +267,8 @@ Public Class frmMemberType
         'Open Connection
         objConMemberType.open()
         'Fill values only if Operation is modify or delete
-        If ByteOperation <> 1 Then
-            If ByteOperation = 2 Then
+        If ByteOperation <> GC__ADDNEW Then
+            If ByteOperation = GC__MODIFY Then
                 lblOperation.Text = "Modify"
             End If
             objCmdMemberType = New OleDb.OleDbCommand("Select MemberType,IDPrefix From tblMemberType Where MemberType=?", objConMemberType)

@@ -53,9 +53,9 @@ Public Class frmPrintCard
         intKeyascii = Asc(e.KeyChar)
         ' KeyPreview is on, so the form sees Esc (which closes it) and Enter (which moves to the
         ' next control) before the focused control does.
-        If intKeyascii = 27 Then
+        If intKeyascii = Keys.Escape Then
             ExitPoint()
-        ElseIf intKeyascii = 13 Then
+        ElseIf intKeyascii = Keys.Enter Then
             SendKeys.Send("{TAB}")
         End If
         e.KeyChar = Chr(intKeyascii)

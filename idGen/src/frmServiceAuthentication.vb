@@ -16,9 +16,9 @@ Public Class frmServiceAuthentication
 
     Private Sub frmServiceAuthentication_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Dim intKeyAscii As Short = Asc(e.KeyChar)
-        If intKeyAscii = 27 Then
+        If intKeyAscii = Keys.Escape Then
             ExitPoint()
-        ElseIf intKeyAscii = 13 Then
+        ElseIf intKeyAscii = Keys.Enter Then
             SendKeys.Send("{TAB}")
         End If
     End Sub

@@ -1,22 +1,22 @@
 Imports System.Data.OleDb
 Public Class frmUserCreation
     ''' <summary>
-    ''' Mode of the form: 1 is New, 2 is Modify, 3 is Delete.
+    ''' Mode of the form: GC__ADDNEW, GC__MODIFY or GC__DELETE.
     ''' </summary>
     Public byteOperation As Byte
 
     Private Sub frmUserCreation_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = MDIParent1
-        If byteOperation = 1 Then
+        If byteOperation = GC__ADDNEW Then
             lblOperation.Text = "New"
         End If
     End Sub
 
     Private Sub frmUserCreation_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Dim intKeyAscii As Short = Asc(e.KeyChar)
-        If intKeyAscii = 27 Then
+        If intKeyAscii = Keys.Escape Then
             ExitPoint()
-        ElseIf intKeyAscii = 13 Then
+        ElseIf intKeyAscii = Keys.Enter Then
             SendKeys.Send("{TAB}")
         End If
     End Sub
@@ -25,8 +25,8 @@ Public Class frmUserCreation
         Dim shtShift As Short = e.KeyData \ &H10000
         If e.KeyCode = Keys.S And shtShift = 2 Then
             SaveData()
-        ElseIf e.KeyCode = Keys.D And shtShift = 2 And byteOperation <> 1 Then
-            byteOperation = 3
+        ElseIf e.KeyCode = Keys.D And shtShift = 2 And byteOperation <> GC__ADDNEW Then
+            byteOperation = GC__DELETE
             SaveData()
         End If
     End Sub
@@ -57,7 +57,7 @@ Public Class frmUserCreation
             txtUserName.Text = Trim(dtrUser.GetString(0))
             txtPassword.Text = Trim(dtrUser.GetString(1))
             cmbUserType.Text = IIf(Trim(dtrUser.GetString(2)) = "A", "Administrator", "Operator")
-            byteOperation = 2
+            byteOperation = GC__MODIFY
             lblOperation.Text = "Modify"
             txtUserID.Enabled = False
         End If
@@ -88,7 +88,7 @@ Public Class frmUserCreation
             cmbUserType.Focus()
             Exit Sub
         End If
-        If byteOperation = 1 And IsExistStrValue("tblUsers", "UserID", Trim(txtUserID.Text)) Then
+        If byteOperation = GC__ADDNEW And IsExistStrValue("tblUsers", "UserID", Trim(txtUserID.Text)) Then
             MsgBox("User ID Already Exists.", MsgBoxStyle.Critical)
             txtUserID.Focus()
             Exit Sub
@@ -99,9 +99,9 @@ Public Class frmUserCreation
             conUser.Open()
             trnUser = conUser.BeginTransaction
             Try
-                If byteOperation = 1 Then
+                If byteOperation = GC__ADDNEW Then
                     cmdUser = New OleDbCommand("Insert Into tblUsers (UserName,Password,UserType,UserID) Values(?,?,?,?)", conUser)
-                ElseIf byteOperation = 2 Then
+                ElseIf byteOperation = GC__MODIFY Then
                     cmdUser = New OleDbCommand("Update tblUsers Set UserName=?, Password=?, UserType=? Where UserID=?", conUser)
                 Else
                     ' The user's rights go with the user.
@@ -111,7 +111,7 @@ Public Class frmUserCreation
                     cmdUser.ExecuteNonQuery()
                     cmdUser = New OleDbCommand("Delete From tblUsers Where UserID=?", conUser)
                 End If
-                If byteOperation <> 3 Then
+                If byteOperation <> GC__DELETE Then
                     cmdUser.Parameters.Add(New OleDbParameter("@UserName", Trim(txtUserName.Text)))
                     cmdUser.Parameters.Add(New OleDbParameter("@Password", Trim(txtPassword.Text)))
                     cmdUser.Parameters.Add(New OleDbParameter("@UserType", IIf(cmbUserType.Text = "Administrator", "A", "O")))
@@ -128,9 +128,9 @@ Public Class frmUserCreation
             conUser.Close()
             ' The form reopens in New mode, as the other entry forms do.
             Me.Close()
-            ShowUserCreationForm(1)
-        ElseIf byteOperation = 3 Then
-            byteOperation = 2
+            ShowUserCreationForm(GC__ADDNEW)
+        ElseIf byteOperation = GC__DELETE Then
+            byteOperation = GC__MODIFY
         End If
     End Sub
 End Class

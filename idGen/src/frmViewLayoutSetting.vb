@@ -50,9 +50,9 @@ Public Class frmViewLayoutSetting
     Private Sub frmViewLayoutSetting_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         Dim MyChar As Short
         MyChar = Asc(e.KeyChar)
-        If MyChar = 27 Then
+        If MyChar = Keys.Escape Then
             ExitPoint()
-        ElseIf MyChar = 13 Then
+        ElseIf MyChar = Keys.Enter Then
             System.Windows.Forms.SendKeys.Send("{TAB}")
         End If
         e.KeyChar = Chr(MyChar)
@@ -122,26 +122,26 @@ Public Class frmViewLayoutSetting
     End Sub
 
     ''' <summary>
-    ''' Saving and deleting share this routine. byteOperation is 1 for add, 2 for modify and 3 for
-    ''' delete, and each is checked against its own permission flag, which must be "Y".
+    ''' Saving and deleting share this routine. byteOperation is GC__ADDNEW, GC__MODIFY or
+    ''' GC__DELETE, and each is checked against its own permission flag, which must be "Y".
     ''' </summary>
     Private Sub SaveData()
         Dim cn As Object
         Dim cmd As Data.OleDb.OleDbCommand
         Dim txn As Data.OleDb.OleDbTransaction
-        If Perm.AddNew <> "Y" And byteOperation = 1 Then
+        If Perm.AddNew <> "Y" And byteOperation = GC__ADDNEW Then
             MsgBox("You are not authorised to add new Layout Setting.", MsgBoxStyle.Information)
             Exit Sub
         End If
 
-        If Perm.Modify <> "Y" And byteOperation = 2 Then
+        If Perm.Modify <> "Y" And byteOperation = GC__MODIFY Then
             MsgBox("You are not authorised to modify Layout Setting.", MsgBoxStyle.Information)
             Exit Sub
         End If
 
-        If Perm.Delete <> "Y" And byteOperation = 3 Then
+        If Perm.Delete <> "Y" And byteOperation = GC__DELETE Then
             MsgBox("You are not authorised to delete Layout Setting.", MsgBoxStyle.Information)
-            byteOperation = 2
+            byteOperation = GC__MODIFY
             Exit Sub
         End If
         cn = New Data.OleDb.OleDbConnection
@@ -209,7 +209,7 @@ Public Class frmViewLayoutSetting
                 cmd.Transaction = txn
                 cmd.ExecuteNonQuery()
 
-                If byteOperation <> 3 Then
+                If byteOperation <> GC__DELETE Then
 
                     ' OleDb binds "?" placeholders by position, not by name, so the Add calls
                     ' below must stay in the same order as this column list. Table and column
@@ -239,7 +239,7 @@ Public Class frmViewLayoutSetting
                     cmd.ExecuteNonQuery()
                 End If
                 txn.Commit()
-                If byteOperation = 3 Then
+                If byteOperation = GC__DELETE Then
                     Me.Close()
                 End If
             Catch ex As Exception
@@ -252,8 +252,8 @@ Public Class frmViewLayoutSetting
         Else
             ' If the delete is declined, the form goes back to modify mode because the row still
             ' exists.
-            If byteOperation = 3 Then
-                byteOperation = 2
+            If byteOperation = GC__DELETE Then
+                byteOperation = GC__MODIFY
             End If
         End If
         cn.Close()
@@ -280,10 +280,10 @@ Public Class frmViewLayoutSetting
         End If
         MyItemData = New ViewLayoutSetting.ViewLayout(cmbCardID.Text, GetFieldSeqNo(Me.cmbFieldSeqNo.Text))
         If Trim(MyItemData.FieldName) = "" Then
-            byteOperation = 1
+            byteOperation = GC__ADDNEW
             lblOperation.Text = "New"
         Else
-            byteOperation = 2
+            byteOperation = GC__MODIFY
             lblOperation.Text = "Modify"
         End If
 
@@ -350,12 +350,12 @@ Public Class frmViewLayoutSetting
     ''' Saves in the mode PrintData set: Modify for a saved field, otherwise New.
     ''' </summary>
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        If byteOperation <> 2 Then byteOperation = 1
+        If byteOperation <> GC__MODIFY Then byteOperation = GC__ADDNEW
         SaveData()
     End Sub
 
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
-        byteOperation = 3
+        byteOperation = GC__DELETE
         SaveData()
     End Sub
 
