@@ -36,7 +36,7 @@ Public Class CommonLibraryTests
         Assert.True(handled("a"c))
         Assert.True(handled("-"c))
         Assert.False(handled("7"c))
-        Assert.False(handled(ChrW(8)))
+        Assert.False(handled(ChrW(Keys.Back)))
         Closing(frm, AddressOf frm.Close)
     End Sub
 End Class

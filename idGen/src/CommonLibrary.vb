@@ -21,7 +21,7 @@ Module CommonLibrary
     ''' Any other key comes back as 0, and the caller drops it.
     ''' </summary>
     Public Sub GetDigit(ByVal strText As String, ByRef KeyAscii As Short, ByVal NumMode As Mode)
-        If Not (KeyAscii = 8 Or (KeyAscii >= 48 And KeyAscii <= 57)) Then KeyAscii = 0
+        If Not (KeyAscii = Keys.Back Or (KeyAscii >= Keys.D0 And KeyAscii <= Keys.D9)) Then KeyAscii = 0
     End Sub
 
     ''' <summary>
