@@ -13,7 +13,7 @@ Public Class CardSettingTests
         Pump()
         frm.txtWidth.Text = "300"
         frm.txtHeight.Text = "200"
-        Choose(frm.StudentPhotoDia, strBG, Sub() frm.SetImage.PerformClick())
+        Choose(frm.BackgroundImageDia, strBG, Sub() frm.SetImage.PerformClick())
         Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal(300, CInt(Scalar("Select Width From tblCardSetting Where CardID='STAFF'")))
         Assert.Equal(IO.File.ReadAllBytes(strBG), Scalar("Select Picture From tblCardBG Where CardID='STAFF'"))

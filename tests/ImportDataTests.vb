@@ -28,7 +28,7 @@ Public Class ImportDataTests
         MakeImage(IO.Path.Combine(strFolder, "2.JPG"), Color.Blue)
         CallPrivate(MainWindow(), "cmdImpData_Click", Nothing, EventArgs.Empty)
         Dim frm As idGen.frmImportData = idGen.My.MyProject.Forms.frmImportData
-        frm.lblBackupFolder.Text = strFolder & IO.Path.DirectorySeparatorChar
+        frm.lblPhotoFolder.Text = strFolder & IO.Path.DirectorySeparatorChar
         Pick(frm, "members")
         Assert.Equal("[Member-ID][Name][Class]", frm.lblExcelFields.Text)
         Assert.Equal("3 2", frm.lblRecs.Text & " " & frm.lblPhotos.Text)
@@ -49,7 +49,7 @@ Public Class ImportDataTests
         Setup()
         Dim frm As New idGen.frmImportData
         frm.Show()
-        frm.lblBackupFolder.Text = IO.Path.GetTempPath()
+        frm.lblPhotoFolder.Text = IO.Path.GetTempPath()
         For Each strBook In {"badid", "zeroid", "noid"}
             Pick(frm, strBook)
             Answer(Sub() CallPrivate(frm, "SaveData"), DialogResult.Yes)

@@ -31,7 +31,7 @@ Public Class MemberEntryTests
         Field(frm, 1).Focus()
         Field(frm, 1).Text = "Asha"
         Field(frm, 2).Text = "X"
-        Choose(frm.StudentPhotoDia, strPhoto, Sub() frm.SetImage.PerformClick())
+        Choose(frm.MemberPhotoDia, strPhoto, Sub() frm.SetImage.PerformClick())
         Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal("Asha X", Scalar("Select Fld1 || ' ' || Fld2 From tblMembers Where MemberID=42"))
         Assert.Equal(IO.File.ReadAllBytes(strPhoto), Scalar("Select Picture From tblMembersPhoto Where MemberType='STUDENT' And MemberID=42"))
@@ -51,7 +51,7 @@ Public Class MemberEntryTests
         ' A photo chosen for the member deleted is not stored.
         frm.txtMemberID.Text = "42"
         Field(frm, 1).Focus()
-        Choose(frm.StudentPhotoDia, strPhoto, Sub() frm.SetImage.PerformClick())
+        Choose(frm.MemberPhotoDia, strPhoto, Sub() frm.SetImage.PerformClick())
         Press(frm, Keys.Control Or Keys.D, DialogResult.Yes)
         Assert.Equal("Do you want to delete this record?", Shown.Last())
         Assert.Equal(0, CInt(Scalar("Select (Select Count(*) From tblMembers Where MemberID=42) + (Select Count(*) From tblMembersPhoto)")))

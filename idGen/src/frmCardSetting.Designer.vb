@@ -44,7 +44,7 @@ Partial Class frmCardSetting
         Me.Label6 = New System.Windows.Forms.Label
         Me.Label5 = New System.Windows.Forms.Label
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog
-        Me.StudentPhotoDia = New System.Windows.Forms.OpenFileDialog
+        Me.BackgroundImageDia = New System.Windows.Forms.OpenFileDialog
         Me.grpOperation.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
@@ -342,9 +342,9 @@ Partial Class frmCardSetting
         Me.Label5.TabIndex = 193
         Me.Label5.Text = "Width of Card"
         '
-        'StudentPhotoDia
+        'BackgroundImageDia
         '
-        Me.StudentPhotoDia.FileName = "OpenFileDialog1"
+        Me.BackgroundImageDia.FileName = "OpenFileDialog1"
         '
         'frmCardSetting
         '
@@ -399,5 +399,5 @@ Partial Class frmCardSetting
     Friend WithEvents SetImage As System.Windows.Forms.Button
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents picImage As System.Windows.Forms.PictureBox
-    Friend WithEvents StudentPhotoDia As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents BackgroundImageDia As System.Windows.Forms.OpenFileDialog
 End Class

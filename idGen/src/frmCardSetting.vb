@@ -287,10 +287,10 @@ Public Class frmCardSetting
 
 #Region "Picture Operation"
     Private Sub SetImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetImage.Click
-        StudentPhotoDia.ShowDialog()
+        BackgroundImageDia.ShowDialog()
         Try
             ' Only the path is kept here. SaveImg reads the file when the setting is saved.
-            picImage.ImageLocation = StudentPhotoDia.FileName
+            picImage.ImageLocation = BackgroundImageDia.FileName
         Catch ex As Exception
             MsgBox("Wrong Image File...", MsgBoxStyle.Critical)
         End Try

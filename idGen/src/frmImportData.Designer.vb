@@ -29,9 +29,9 @@ Partial Class frmImportData
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
         Me.Label2 = New System.Windows.Forms.Label
         Me.cmbExtension = New System.Windows.Forms.ComboBox
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.cmdPhotoFolder = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
-        Me.lblBackupFolder = New System.Windows.Forms.Label
+        Me.lblPhotoFolder = New System.Windows.Forms.Label
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog
         Me.DGrid = New System.Windows.Forms.DataGridView
         Me.FPath = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -107,9 +107,9 @@ Partial Class frmImportData
         '
         Me.GroupBox1.Controls.Add(Me.Label2)
         Me.GroupBox1.Controls.Add(Me.cmbExtension)
-        Me.GroupBox1.Controls.Add(Me.Button1)
+        Me.GroupBox1.Controls.Add(Me.cmdPhotoFolder)
         Me.GroupBox1.Controls.Add(Me.Label1)
-        Me.GroupBox1.Controls.Add(Me.lblBackupFolder)
+        Me.GroupBox1.Controls.Add(Me.lblPhotoFolder)
         Me.GroupBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.GroupBox1.ForeColor = System.Drawing.Color.Navy
         Me.GroupBox1.Location = New System.Drawing.Point(474, 91)
@@ -142,20 +142,20 @@ Partial Class frmImportData
         Me.cmbExtension.TabIndex = 32
         Me.cmbExtension.Text = "JPG"
         '
-        'Button1
+        'cmdPhotoFolder
         '
-        Me.Button1.BackColor = System.Drawing.Color.Tan
-        Me.Button1.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.Button1.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.Button1.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.ForeColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.Button1.Location = New System.Drawing.Point(9, 60)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(191, 28)
-        Me.Button1.TabIndex = 67
-        Me.Button1.Text = "Select folder location ..."
-        Me.Button1.UseVisualStyleBackColor = False
+        Me.cmdPhotoFolder.BackColor = System.Drawing.Color.Tan
+        Me.cmdPhotoFolder.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.cmdPhotoFolder.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.cmdPhotoFolder.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.cmdPhotoFolder.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdPhotoFolder.ForeColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.cmdPhotoFolder.Location = New System.Drawing.Point(9, 60)
+        Me.cmdPhotoFolder.Name = "cmdPhotoFolder"
+        Me.cmdPhotoFolder.Size = New System.Drawing.Size(191, 28)
+        Me.cmdPhotoFolder.TabIndex = 67
+        Me.cmdPhotoFolder.Text = "Select folder location ..."
+        Me.cmdPhotoFolder.UseVisualStyleBackColor = False
         '
         'Label1
         '
@@ -168,15 +168,15 @@ Partial Class frmImportData
         Me.Label1.TabIndex = 33
         Me.Label1.Text = "File Extension"
         '
-        'lblBackupFolder
+        'lblPhotoFolder
         '
-        Me.lblBackupFolder.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.lblBackupFolder.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblBackupFolder.ForeColor = System.Drawing.Color.Navy
-        Me.lblBackupFolder.Location = New System.Drawing.Point(9, 91)
-        Me.lblBackupFolder.Name = "lblBackupFolder"
-        Me.lblBackupFolder.Size = New System.Drawing.Size(338, 33)
-        Me.lblBackupFolder.TabIndex = 12
+        Me.lblPhotoFolder.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblPhotoFolder.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPhotoFolder.ForeColor = System.Drawing.Color.Navy
+        Me.lblPhotoFolder.Location = New System.Drawing.Point(9, 91)
+        Me.lblPhotoFolder.Name = "lblPhotoFolder"
+        Me.lblPhotoFolder.Size = New System.Drawing.Size(338, 33)
+        Me.lblPhotoFolder.TabIndex = 12
         '
         'DGrid
         '
@@ -471,10 +471,10 @@ Partial Class frmImportData
     Friend WithEvents cmdSave As System.Windows.Forms.Button
     Friend WithEvents cmdExit As System.Windows.Forms.Button
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-    Friend WithEvents lblBackupFolder As System.Windows.Forms.Label
+    Friend WithEvents lblPhotoFolder As System.Windows.Forms.Label
     Friend WithEvents cmbExtension As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents cmdPhotoFolder As System.Windows.Forms.Button
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents DGrid As System.Windows.Forms.DataGridView
     Friend WithEvents Label2 As System.Windows.Forms.Label

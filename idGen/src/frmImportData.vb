@@ -70,14 +70,14 @@ Public Class frmImportData
         ExitPoint()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub cmdPhotoFolder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdPhotoFolder.Click
         FolderBrowserDialog1.ShowDialog()
         ' A drive root such as "C:\" is three characters and already ends in a separator. Any
         ' other folder gets the path separator appended, so the file name can be joined directly.
         If Len(Trim(FolderBrowserDialog1.SelectedPath)) = 3 Then
-            lblBackupFolder.Text = FolderBrowserDialog1.SelectedPath
+            lblPhotoFolder.Text = FolderBrowserDialog1.SelectedPath
         Else
-            lblBackupFolder.Text = Trim(FolderBrowserDialog1.SelectedPath) & IO.Path.DirectorySeparatorChar
+            lblPhotoFolder.Text = Trim(FolderBrowserDialog1.SelectedPath) & IO.Path.DirectorySeparatorChar
         End If
     End Sub
 
@@ -208,9 +208,9 @@ Public Class frmImportData
             Try
                 ' Reading throws when the file is missing or is not an image. The catch
                 ' marks the row "X" and clears its path, so SaveImg skips it.
-                DGrid(4, i).Value = GetImageFromRawdata(GetRawdataOfImage(Trim(lblBackupFolder.Text) & Trim(DGrid(3, i).Value) & "." & Trim(cmbExtension.Text)))
+                DGrid(4, i).Value = GetImageFromRawdata(GetRawdataOfImage(Trim(lblPhotoFolder.Text) & Trim(DGrid(3, i).Value) & "." & Trim(cmbExtension.Text)))
                 DGrid(2, i).Value = "OK"
-                DGrid(0, i).Value = (Trim(lblBackupFolder.Text) & Trim(DGrid(3, i).Value) & "." & Trim(cmbExtension.Text))
+                DGrid(0, i).Value = (Trim(lblPhotoFolder.Text) & Trim(DGrid(3, i).Value) & "." & Trim(cmbExtension.Text))
                 ' Rows with a photo are made 100 high so the stretched image is visible. Rows
                 ' without one are 20 high.
                 DGrid.Rows(i).Height = 100
@@ -259,7 +259,7 @@ Public Class frmImportData
             Exit Sub
         End If
 
-        If Trim(lblBackupFolder.Text) = "" Then
+        If Trim(lblPhotoFolder.Text) = "" Then
             MsgBox("Must select folder where images are available.", MsgBoxStyle.Critical)
             oCn.Close()
             Exit Sub

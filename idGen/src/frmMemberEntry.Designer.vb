@@ -36,7 +36,7 @@ Partial Class frmMemberEntry
         Me.txtMemberID = New System.Windows.Forms.TextBox()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.SaveFileDialog1 = New System.Windows.Forms.SaveFileDialog()
-        Me.StudentPhotoDia = New System.Windows.Forms.OpenFileDialog()
+        Me.MemberPhotoDia = New System.Windows.Forms.OpenFileDialog()
         Me.grpOperation.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
@@ -247,9 +247,9 @@ Partial Class frmMemberEntry
         'SaveFileDialog1
         '
         '
-        'StudentPhotoDia
+        'MemberPhotoDia
         '
-        Me.StudentPhotoDia.FileName = "OpenFileDialog1"
+        Me.MemberPhotoDia.FileName = "OpenFileDialog1"
         '
         'frmMemberEntry
         '
@@ -295,7 +295,7 @@ Partial Class frmMemberEntry
     Friend WithEvents SetImage As System.Windows.Forms.Button
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents picImage As System.Windows.Forms.PictureBox
-    Friend WithEvents StudentPhotoDia As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents MemberPhotoDia As System.Windows.Forms.OpenFileDialog
     Friend WithEvents cmbMemberType As System.Windows.Forms.ComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
 End Class

@@ -419,9 +419,9 @@ Public Class frmMemberEntry
 	End Sub
 
     Private Sub SetImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetImage.Click
-        StudentPhotoDia.ShowDialog()
+        MemberPhotoDia.ShowDialog()
         Try
-            picImage.ImageLocation = StudentPhotoDia.FileName
+            picImage.ImageLocation = MemberPhotoDia.FileName
         Catch Ex As Exception
             MsgBox("Wrong Image File...", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical)
         End Try

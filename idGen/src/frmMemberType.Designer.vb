@@ -30,7 +30,7 @@ Partial Class frmMemberType
         Me.grpOperation = New System.Windows.Forms.GroupBox
         Me.lblOperation = New System.Windows.Forms.Label
         Me.Panel2 = New System.Windows.Forms.Panel
-        Me.cmbExit = New System.Windows.Forms.Button
+        Me.cmdExit = New System.Windows.Forms.Button
         Me.cmdSave = New System.Windows.Forms.Button
         CType(Me.Grid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
@@ -136,7 +136,7 @@ Partial Class frmMemberType
         '
         Me.Panel2.BackColor = System.Drawing.Color.LightGoldenrodYellow
         Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel2.Controls.Add(Me.cmbExit)
+        Me.Panel2.Controls.Add(Me.cmdExit)
         Me.Panel2.Controls.Add(Me.cmdSave)
         Me.Panel2.Controls.Add(Me.txtIDPrefix)
         Me.Panel2.Controls.Add(Me.txtMemberType)
@@ -147,22 +147,22 @@ Partial Class frmMemberType
         Me.Panel2.Size = New System.Drawing.Size(404, 121)
         Me.Panel2.TabIndex = 1
         '
-        'cmbExit
+        'cmdExit
         '
-        Me.cmbExit.BackColor = System.Drawing.Color.Tan
-        Me.cmbExit.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.cmbExit.FlatAppearance.BorderSize = 2
-        Me.cmbExit.FlatAppearance.CheckedBackColor = System.Drawing.Color.Olive
-        Me.cmbExit.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.cmbExit.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.cmbExit.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.cmbExit.ForeColor = System.Drawing.Color.LightGoldenrodYellow
-        Me.cmbExit.Location = New System.Drawing.Point(205, 78)
-        Me.cmbExit.Name = "cmbExit"
-        Me.cmbExit.Size = New System.Drawing.Size(102, 28)
-        Me.cmbExit.TabIndex = 8
-        Me.cmbExit.Text = "E&xit"
-        Me.cmbExit.UseVisualStyleBackColor = False
+        Me.cmdExit.BackColor = System.Drawing.Color.Tan
+        Me.cmdExit.FlatAppearance.BorderColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.cmdExit.FlatAppearance.BorderSize = 2
+        Me.cmdExit.FlatAppearance.CheckedBackColor = System.Drawing.Color.Olive
+        Me.cmdExit.FlatAppearance.MouseDownBackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.cmdExit.FlatAppearance.MouseOverBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.cmdExit.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.cmdExit.ForeColor = System.Drawing.Color.LightGoldenrodYellow
+        Me.cmdExit.Location = New System.Drawing.Point(205, 78)
+        Me.cmdExit.Name = "cmdExit"
+        Me.cmdExit.Size = New System.Drawing.Size(102, 28)
+        Me.cmdExit.TabIndex = 8
+        Me.cmdExit.Text = "E&xit"
+        Me.cmdExit.UseVisualStyleBackColor = False
         '
         'cmdSave
         '
@@ -213,7 +213,7 @@ Partial Class frmMemberType
     Friend WithEvents lblHeading As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents Panel2 As System.Windows.Forms.Panel
-    Friend WithEvents cmbExit As System.Windows.Forms.Button
+    Friend WithEvents cmdExit As System.Windows.Forms.Button
     Friend WithEvents cmdSave As System.Windows.Forms.Button
     Friend WithEvents grpOperation As System.Windows.Forms.GroupBox
     Friend WithEvents lblOperation As System.Windows.Forms.Label
