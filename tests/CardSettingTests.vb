@@ -14,6 +14,8 @@ Public Class CardSettingTests
         frm.txtWidth.Text = "300"
         frm.txtHeight.Text = "200"
         Choose(frm.BackgroundImageDia, strBG, Sub() frm.SetImage.PerformClick())
+        ' Saved with the focus back in the ID box: the values typed are stored.
+        frm.cmbCardID.Focus()
         Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
         Assert.Equal(300, CInt(Scalar("Select Width From tblCardSetting Where CardID='STAFF'")))
         Assert.Equal(IO.File.ReadAllBytes(strBG), Scalar("Select Picture From tblCardBG Where CardID='STAFF'"))

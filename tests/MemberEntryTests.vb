@@ -45,7 +45,12 @@ Public Class MemberEntryTests
             Assert.Equal({40, 50, Color.Blue.ToArgb}, {bmp.Width, bmp.Height, bmp.GetPixel(5, 5).ToArgb})
         End Using
         Field(frm, 2).Text = "XI"
-        Press(frm, Keys.Control Or Keys.S, DialogResult.Yes)
+        ' Saved with the Save button, the focus last in the ID box: the change is stored.
+        frm.txtMemberID.Focus()
+        Answer(Sub()
+                   frm.cmdSaveSetting.Focus()
+                   frm.cmdSaveSetting.PerformClick()
+               End Sub, DialogResult.Yes)
         Assert.Equal("XI", Scalar("Select Fld2 From tblMembers Where MemberID=42"))
 
         ' A photo chosen for the member deleted is not stored.

@@ -67,12 +67,13 @@ Public Class frmCardSetting
     End Sub
 
     ''' <summary>
-    ''' Leaving the box and picking an item both reload the fields. An unknown code clears anything
-    ''' already typed and switches to New. The box also loses the focus to the delete's confirmation,
-    ''' where a reload would turn the delete back into Modify.
+    ''' Leaving the box for another box and picking an item both reload the fields. An unknown code
+    ''' clears anything already typed and switches to New. The box also loses the focus to a
+    ''' confirmation and to the Save button, where a reload would put the stored values over the
+    ''' ones to save, or turn the delete back into Modify.
     ''' </summary>
     Private Sub cmbCardID_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCardID.LostFocus
-        If Me.ByteOperation <> GC__DELETE Then Call PrintData(cmbCardID.Text)
+        If Me.ByteOperation <> GC__DELETE And Me.ActiveControl IsNot cmbCardID And Me.ActiveControl IsNot cmdSaveSetting Then Call PrintData(cmbCardID.Text)
     End Sub
 
     Private Sub cmbCardID_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCardID.SelectedValueChanged

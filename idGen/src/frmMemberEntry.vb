@@ -127,7 +127,9 @@ Public Class frmMemberEntry
 	End Sub
 
 	Private Sub txtMemberID_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtMemberID.LostFocus
-		If Trim(cmbCardID.Text) <> "" And Trim(txtMemberID.Text) <> "" Then
+		' Only leaving for another box reloads: a confirmation or the Save button that takes the
+		' focus keeps the values to save.
+		If Trim(cmbCardID.Text) <> "" And Trim(txtMemberID.Text) <> "" And ActiveControl IsNot txtMemberID And ActiveControl IsNot cmdSaveSetting Then
             PrintMemberData(cmbMemberType.Text, txtMemberID.Text)
 		End If
 	End Sub
